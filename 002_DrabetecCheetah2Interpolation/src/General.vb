@@ -119,8 +119,9 @@ Public Class General
                 End If
             Loop
 
-            ' Recursively sort the two halves.
-            QuickSortXYZ(XYZ, min, ptr - 1)
+            ' Recursively sort the two halves. A left half ending at -1 is empty and must not
+            ' be passed on, because -1 means the whole array.
+            If ptr - 1 > min Then QuickSortXYZ(XYZ, min, ptr - 1)
             QuickSortXYZ(XYZ, ptr + 1, max)
         End If
     End Sub
