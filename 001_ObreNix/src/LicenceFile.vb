@@ -565,7 +565,7 @@ Public Class LicenceFile
 
         '' Initialize Objects
         Dim Key As Byte() = Encoding.UTF8.GetBytes(Hash(EncryptionKey))
-        Dim Data As Byte() = Text.Encoding.Unicode.GetBytes(source)
+        Dim Data As Byte() = System.Text.Encoding.Unicode.GetBytes(source)
 
         '' Create Encryption Object
         Using AES As New AesCryptoServiceProvider()
@@ -616,7 +616,7 @@ Public Class LicenceFile
 
             Dim tmpArray As Byte() = New Byte(Data.Length) {}
             Dim tmpInt As Integer = Decryption.Read(tmpArray, 0, tmpArray.Length)
-            Dim FinalString As String = Text.Encoding.Unicode.GetString(tmpArray, 0, tmpInt)
+            Dim FinalString As String = System.Text.Encoding.Unicode.GetString(tmpArray, 0, tmpInt)
 
             AES.Clear()
             Decryption.Dispose()
@@ -634,7 +634,7 @@ Public Class LicenceFile
 
         Using MD5 As New MD5CryptoServiceProvider
 
-            Dim Data As Byte() = Text.Encoding.Unicode.GetBytes(source)
+            Dim Data As Byte() = System.Text.Encoding.Unicode.GetBytes(source)
             Dim DataStream As New MemoryStream(Data)
 
             Dim HashData As Byte() = MD5.ComputeHash(DataStream)
@@ -656,7 +656,7 @@ Public Class LicenceFile
 
         Using SHA1 As New SHA1CryptoServiceProvider
 
-            Dim Data As Byte() = Text.Encoding.Unicode.GetBytes(source)
+            Dim Data As Byte() = System.Text.Encoding.Unicode.GetBytes(source)
             Dim DataStream As New MemoryStream(Data)
 
             Dim HashData As Byte() = SHA1.ComputeHash(DataStream)

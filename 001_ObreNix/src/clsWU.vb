@@ -87,6 +87,25 @@ Partial Public Class clsWU
     End Sub
 #End Region
 
+#Region " Public Methods "
+
+    ''' <summary>
+    ''' Runs the WebUpdate client once for the service, profile, identity and account held here,
+    ''' then records the time in WU_LastUpdate, which the update modes count from. The client
+    ''' answers through its events: a restart request when a newer version is out, close otherwise.
+    ''' </summary>
+    Public Sub Update()
+        _WebUpdate = New WebUpdate.Automation
+        AddHandler _WebUpdate.OnRequestRestart, AddressOf _WebUpdate_OnRequestRestart
+        AddHandler _WebUpdate.OnClose, AddressOf _WebUpdate_OnClose
+
+        _WebUpdate.CheckForUpdates(_ServiceURL, _ProfileKey, _Identity, _Username, _Password)
+
+        My.Settings("WU_LastUpdate") = Now
+    End Sub
+
+#End Region
+
 #Region " Private Functions "
 
     ''' <summary>

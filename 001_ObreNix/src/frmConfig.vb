@@ -93,7 +93,7 @@ Public Class frmConfig
         'Reset Permissions
         ResetPermissions()
 
-        Dim LangTable As New dsLanguage.tLexiconLanguageDataTable
+        Dim LangTable As New dsLanguages.tLexiconLanguageDataTable
         Dim CountryImageStorage As DevExpress.Utils.ImageCollection
         Dim CountryLargeImageStorage As DevExpress.Utils.ImageCollection
 
@@ -111,7 +111,7 @@ Public Class frmConfig
         End Using
 
         'Get Language Table
-        Using tLexiconLanguageTableAdapter As New dsLanguageTableAdapters.tLexiconLanguageTableAdapter
+        Using tLexiconLanguageTableAdapter As New dsLanguagesTableAdapters.tLexiconLanguageTableAdapter
             tLexiconLanguageTableAdapter.Fill(LangTable)
         End Using
 
@@ -221,12 +221,12 @@ Public Class frmConfig
 
             ' Every language row adds exactly one image to each collection, falling back to
             ' noimage.png. This keeps image index iCount in line with the item added below.
-            If System.IO.File.Exists(My.Application.Info.DirectoryPath & "\Images\Flags\" & LangTable(iCount).fFlag) Then
-                CountryImageStorage.AddImage(Image.FromFile(My.Application.Info.DirectoryPath & "\Images\Flags\" & LangTable(iCount).fFlag))
-                CountryLargeImageStorage.AddImage(Image.FromFile(My.Application.Info.DirectoryPath & "\Images\Flags\" & LangTable(iCount).fFlag))
+            If System.IO.File.Exists(My.Application.Info.DirectoryPath & "/Images/Flags/" & LangTable(iCount).fFlag) Then
+                CountryImageStorage.AddImage(Image.FromFile(My.Application.Info.DirectoryPath & "/Images/Flags/" & LangTable(iCount).fFlag))
+                CountryLargeImageStorage.AddImage(Image.FromFile(My.Application.Info.DirectoryPath & "/Images/Flags/" & LangTable(iCount).fFlag))
             Else
-                CountryImageStorage.AddImage(Image.FromFile(My.Application.Info.DirectoryPath & "\Images\Flags\noimage.png"))
-                CountryLargeImageStorage.AddImage(Image.FromFile(My.Application.Info.DirectoryPath & "\Images\Flags\noimage.png"))
+                CountryImageStorage.AddImage(Image.FromFile(My.Application.Info.DirectoryPath & "/Images/Flags/noimage.png"))
+                CountryLargeImageStorage.AddImage(Image.FromFile(My.Application.Info.DirectoryPath & "/Images/Flags/noimage.png"))
             End If
 
             cmbCountryImages.Properties.Items.Add(New ImageComboBoxItem(LangTable(iCount).fLanguage, LangTable(iCount).fLanguageKey, iCount))

@@ -101,16 +101,16 @@ Partial Public Class frmSelection
         For i As Integer = 0 To FanRanges.Rows.Count - 1
             ' fFanGroupImage is part of the format string, so {0} in it becomes the base directory
             ' and {1} the fan group. Braces in an image name are read as placeholders.
-            If System.IO.File.Exists(String.Format("{0}\Images\Ranges\Small\" & FanRanges.Item(i).fFanGroupImage, System.AppDomain.CurrentDomain.BaseDirectory, FanRanges.Item(i).fFanGroup)) Then
+            If System.IO.File.Exists(String.Format("{0}/Images/Ranges/Small/" & FanRanges.Item(i).fFanGroupImage, System.AppDomain.CurrentDomain.BaseDirectory, FanRanges.Item(i).fFanGroup)) Then
                 Dim tempImage As Image
-                tempImage = Image.FromFile(String.Format("{0}\Images\Ranges\Small\" & FanRanges.Item(i).fFanGroupImage, System.AppDomain.CurrentDomain.BaseDirectory, FanRanges.Item(i).fFanGroup))
+                tempImage = Image.FromFile(String.Format("{0}/Images/Ranges/Small/" & FanRanges.Item(i).fFanGroupImage, System.AppDomain.CurrentDomain.BaseDirectory, FanRanges.Item(i).fFanGroup))
 
                 FanRanges.Item(i)("fImage") = GetImageData(tempImage)
             Else
                 ' Ranges without an image file show missing.png. If that file is absent too,
                 ' Image.FromFile throws and loading stops.
                 Dim tempImage As Image
-                tempImage = Image.FromFile(System.AppDomain.CurrentDomain.BaseDirectory & "\Images\Ranges\Small\missing.png")
+                tempImage = Image.FromFile(System.AppDomain.CurrentDomain.BaseDirectory & "/Images/Ranges/Small/missing.png")
                 FanRanges.Item(i)("fImage") = GetImageData(tempImage)
             End If
         Next

@@ -82,10 +82,10 @@ Public Class frmTechnical
                     ' absent. This keeps image index i paired with row i.
                     For i As Integer = 0 To tOrientation.Rows.Count - 1
                         'VERIFY THE IMAGE EXIST
-                        If System.IO.File.Exists(System.AppDomain.CurrentDomain.BaseDirectory & "\Images\Discharge\" & tOrientation(i).fOrientationImage) Then
-                            dischargeImgCollection.AddImage(Image.FromFile(System.AppDomain.CurrentDomain.BaseDirectory & "\Images\Discharge\" & tOrientation(i).fOrientationImage))
+                        If System.IO.File.Exists(System.AppDomain.CurrentDomain.BaseDirectory & "/Images/Discharge/" & tOrientation(i).fOrientationImage) Then
+                            dischargeImgCollection.AddImage(Image.FromFile(System.AppDomain.CurrentDomain.BaseDirectory & "/Images/Discharge/" & tOrientation(i).fOrientationImage))
                         Else
-                            dischargeImgCollection.AddImage(Image.FromFile(System.AppDomain.CurrentDomain.BaseDirectory & "\Images\Discharge\missing.png"))
+                            dischargeImgCollection.AddImage(Image.FromFile(System.AppDomain.CurrentDomain.BaseDirectory & "/Images/Discharge/missing.png"))
                         End If
                         cmbDischarge.Properties.Items.Add(New DevExpress.XtraEditors.Controls.ImageComboBoxItem(tOrientation(i).fOrientation, tOrientation(i).fOrientationID, i))
                     Next
@@ -161,8 +161,8 @@ Public Class frmTechnical
                 myTable.FillByFanID(drawingTable, myFan.FanId, IIf(myFan.SelectionInformation.DriveType = Constants.DriveType.Undefined, 1, 5), cmbDischarge.Value)
                 ' The drawing is replaced only when a row exists and its file is on disk.
                 ' Otherwise the previous image stays on screen.
-                If drawingTable.Rows.Count > 0 AndAlso System.IO.File.Exists(System.AppDomain.CurrentDomain.BaseDirectory & "\Drawings\" & drawingTable(0).fDrawing) Then
-                    imgDrawing = New System.Drawing.Imaging.Metafile(System.AppDomain.CurrentDomain.BaseDirectory & "\Drawings\" & drawingTable(0).fDrawing)
+                If drawingTable.Rows.Count > 0 AndAlso System.IO.File.Exists(System.AppDomain.CurrentDomain.BaseDirectory & "/Drawings/" & drawingTable(0).fDrawing) Then
+                    imgDrawing = New System.Drawing.Imaging.Metafile(System.AppDomain.CurrentDomain.BaseDirectory & "/Drawings/" & drawingTable(0).fDrawing)
                     imgDrawing2.Image = imgDrawing
                 End If
             End Using
@@ -394,7 +394,7 @@ Public Class frmTechnical
 
 
         myFan.SelectionInformation.DriveType = cmbDriveType.EditValue
-        Dim myDAL As New ObreNix.DataLayer
+        Dim myDAL As New Drabetec.Cheetah2.ObreNix.DataLayer
         Dim mySelection As New Drabetec.Cheetah2.AeroDynamicSelection
         ' The selection type is reset to None before reselecting. This clears any by-speed
         ' selection left by an axial direct motor.

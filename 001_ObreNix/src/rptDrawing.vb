@@ -37,8 +37,8 @@ Public Class rptDrawing
                 ' With no matching row or no file on disk the picture stays empty; only the first
                 ' row is used.
                 If dtD.Rows.Count > 0 Then
-                    If IO.File.Exists(AppDomain.CurrentDomain.BaseDirectory & "\Drawings\" & dtD.Item(0).fDrawing) Then
-                        Me.imgDrawing.Image = New Imaging.Metafile(AppDomain.CurrentDomain.BaseDirectory & "\Drawings\" & dtD.Item(0).fDrawing)
+                    If IO.File.Exists(AppDomain.CurrentDomain.BaseDirectory & "/Drawings/" & dtD.Item(0).fDrawing) Then
+                        Me.imgDrawing.Image = New Imaging.Metafile(AppDomain.CurrentDomain.BaseDirectory & "/Drawings/" & dtD.Item(0).fDrawing)
                     End If
                 End If
             End Using

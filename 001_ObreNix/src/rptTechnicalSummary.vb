@@ -77,7 +77,7 @@ Public Class rptTechnicalSummary
     Public Sub PopulateFans()
 
         ' With no fans in the project, only the header grid and line are printed.
-        For Each Fan As ObreNix.ObreNixFan In myProject.Fans
+        For Each Fan As Drabetec.Cheetah2.ObreNix.ObreNixFan In myProject.Fans
 
             Dim x As Integer = 0
             Dim y As Integer = 0

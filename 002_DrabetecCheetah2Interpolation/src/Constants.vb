@@ -92,8 +92,8 @@
         End Enum
 
         ''' <summary>
-        ''' dB: sound power Lw; dBA: A-weighted sound pressure Lp at the spectrum's distance;
-        ''' dBA_Lw: A-weighted sound power; dBA_Lp: A-weighted sound pressure at the distance.
+        ''' As the program labels them: dB and dBA_Lw the A-weighted sound power Lw(A); dBA and
+        ''' dBA_Lp the A-weighted sound pressure Lp(A) at the spectrum's distance.
         ''' </summary>
         Public Enum SoundUnit
             dB = 0
