@@ -325,7 +325,7 @@ Partial Class frmProject
         Me.colTotalPrice.AppearanceHeader.Options.UseTextOptions = True
         Me.colTotalPrice.AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Far
         Me.colTotalPrice.Caption = "Total Price"
-        Me.colTotalPrice.FieldName = "Total Price"
+        Me.colTotalPrice.FieldName = "TotalPrice"
         Me.colTotalPrice.Format.FormatString = "N2"
         Me.colTotalPrice.Format.FormatType = DevExpress.Utils.FormatType.Numeric
         Me.colTotalPrice.Name = "colTotalPrice"

@@ -193,7 +193,7 @@ Public Class rptTechnicalSummary
 
             'Lw
             cell = New DevExpress.XtraReports.UI.XRTableCell
-            cell.Text = Math.Round(Fan.InletSpectrum.Overall(Constants.SoundUnit.dBA))
+            cell.Text = Math.Round(Fan.InletSpectrum.Overall(Constants.SoundUnit.dB))
             cell.Size = New Size(cellGridLw.SizeF.Width, 10)
             cell.TextAlignment = DevExpress.XtraPrinting.TextAlignment.TopCenter
             x += cell.Width
@@ -202,7 +202,7 @@ Public Class rptTechnicalSummary
             'Lp and Distance
             cellGridLp.Text = "Lp dB(A) @ " & Fan.InletSpectrum.Distance & DistanceUnitToString(Fan.InletSpectrum.DistanceUnit)
             cell = New DevExpress.XtraReports.UI.XRTableCell
-            cell.Text = Math.Round(Fan.InletSpectrum.Overall(Constants.SoundUnit.dB))
+            cell.Text = Math.Round(Fan.InletSpectrum.Overall(Constants.SoundUnit.dBA))
             cell.Size = New Size(cellGridLp.SizeF.Width, 10)
             cell.TextAlignment = DevExpress.XtraPrinting.TextAlignment.TopCenter
             x += cell.Width

@@ -123,8 +123,9 @@ End Namespace
 Namespace DevExpress.XtraTabbedMdi
 
     ''' <summary>
-    ''' Shows the MDI children of MdiParent maximized, one at a time, with a strip of tab buttons
-    ''' to switch between them and a button that closes the active one.
+    ''' Shows the MDI children of MdiParent one at a time, each filling the MDI area without a
+    ''' border, with a strip of tab buttons to switch between them (the top child's is pressed)
+    ''' and a button that closes the active child.
     ''' </summary>
     Public Class XtraTabbedMdiManager
         Inherits Component
@@ -132,6 +133,8 @@ Namespace DevExpress.XtraTabbedMdi
 
         Private ReadOnly Strip As New ToolStrip With {.GripStyle = ToolStripGripStyle.Hidden}
         Private _MdiParent As Form
+        Private Client As MdiClient
+        Private Arranging As Boolean
 
         Public ReadOnly Property Appearance As New AppearanceObject
         Public ReadOnly Property AppearancePage As New XtraTab.PageAppearance
@@ -153,9 +156,9 @@ Namespace DevExpress.XtraTabbedMdi
                 Return _MdiParent
             End Get
             Set(ByVal value As Form)
-                If _MdiParent IsNot Nothing Then RemoveHandler _MdiParent.MdiChildActivate, AddressOf Parent_MdiChildActivate
+                If _MdiParent IsNot Nothing Then RemoveHandler _MdiParent.MdiChildActivate, AddressOf Arrange
                 _MdiParent = value
-                If value IsNot Nothing Then AddHandler value.MdiChildActivate, AddressOf Parent_MdiChildActivate
+                If value IsNot Nothing Then AddHandler value.MdiChildActivate, AddressOf Arrange
             End Set
         End Property
 
@@ -169,25 +172,47 @@ Namespace DevExpress.XtraTabbedMdi
             If _MdiParent Is Nothing Then Return
             Strip.Dock = If(HeaderLocation = XtraTab.TabHeaderLocation.Bottom, DockStyle.Bottom, DockStyle.Top)
             _MdiParent.Controls.Add(Strip)
+            Arrange(Nothing, EventArgs.Empty)
         End Sub
 
-        Private Sub Parent_MdiChildActivate(ByVal sender As Object, ByVal e As EventArgs)
-            Dim active As Form = _MdiParent.ActiveMdiChild
-            If active IsNot Nothing AndAlso Not Strip.Items.OfType(Of ToolStripButton).Any(Function(b) b.Tag Is active) Then
-                active.FormBorderStyle = FormBorderStyle.None
-                active.WindowState = FormWindowState.Maximized
-                Dim tab As New ToolStripButton(active.Text) With {.Tag = active}
-                AddHandler tab.Click, Sub(s, a) active.Activate()
-                AddHandler active.TextChanged, Sub(s, a) tab.Text = active.Text
-                AddHandler active.FormClosed, Sub(s, a)
-                                                  Strip.Items.Remove(tab)
-                                                  tab.Dispose()
-                                              End Sub
-                Strip.Items.Insert(Strip.Items.Count - 1, tab)
+        ''' <summary>
+        ''' Gives each child a tab and the whole MDI area, and presses the tab of the child on top.
+        ''' Runs when a child is activated, added or brought to front, and when the area resizes.
+        ''' </summary>
+        Private Sub Arrange(ByVal sender As Object, ByVal e As EventArgs)
+            If Arranging OrElse _MdiParent Is Nothing Then Return
+            If Client Is Nothing Then
+                Client = _MdiParent.Controls.OfType(Of MdiClient).FirstOrDefault
+                If Client Is Nothing Then Return
+                AddHandler Client.Layout, AddressOf Arrange
             End If
-            For Each b As ToolStripButton In Strip.Items.OfType(Of ToolStripButton)()
-                If b.Tag IsNot Nothing Then b.Checked = (b.Tag Is active)
+            Arranging = True
+            Dim children As List(Of Form) = Client.Controls.OfType(Of Form).ToList
+            For Each child As Form In children
+                If Not Strip.Items.OfType(Of ToolStripButton).Any(Function(b) b.Tag Is child) Then AddTab(child)
+                If child.Bounds <> Client.ClientRectangle Then child.Bounds = Client.ClientRectangle
             Next
+            Dim top As Form = children.FirstOrDefault(Function(f) f.Visible)
+            For Each b As ToolStripButton In Strip.Items.OfType(Of ToolStripButton)()
+                If b.Tag IsNot Nothing Then b.Checked = (b.Tag Is top)
+            Next
+            Arranging = False
+        End Sub
+
+        Private Sub AddTab(ByVal child As Form)
+            child.FormBorderStyle = FormBorderStyle.None
+            child.WindowState = FormWindowState.Normal
+            Dim tab As New ToolStripButton(child.Text) With {.Tag = child}
+            AddHandler tab.Click, Sub(s, a)
+                                      child.Activate()
+                                      child.BringToFront()
+                                  End Sub
+            AddHandler child.TextChanged, Sub(s, a) tab.Text = child.Text
+            AddHandler child.Disposed, Sub(s, a)
+                                           Strip.Items.Remove(tab)
+                                           tab.Dispose()
+                                       End Sub
+            Strip.Items.Insert(Strip.Items.Count - 1, tab)
         End Sub
     End Class
 

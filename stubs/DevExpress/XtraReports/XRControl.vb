@@ -252,7 +252,7 @@ Namespace DevExpress.XtraReports.UI
                          If Not String.IsNullOrEmpty(value) Then
                              Dim state As Drawing2D.GraphicsState = g.Save()
                              g.SetClip(bounds)
-                             Using b As New SolidBrush(fore), sf As New StringFormat()
+                             Using b As New SolidBrush(fore), sf As New StringFormat(StringFormat.GenericTypographic)
                                  sf.Alignment = CType(CInt(align) Mod 3, StringAlignment)
                                  sf.LineAlignment = CType(CInt(align) \ 3, StringAlignment)
                                  g.DrawString(value, textFont, b, textBounds, sf)

@@ -115,8 +115,6 @@ Namespace DevExpress.XtraTreeList
 
     Public Class TreeListOptionsView
         Private ReadOnly _Owner As TreeList
-        Private _ShowHorzLines As Boolean = True
-        Private _ShowVertLines As Boolean = True
         Private _ShowSummaryFooter As Boolean
 
         Friend Sub New(ByVal owner As TreeList)
@@ -125,26 +123,8 @@ Namespace DevExpress.XtraTreeList
 
         Public Property ShowFocusedFrame As Boolean = True
         Public Property ShowIndicator As Boolean = True
-
-        Public Property ShowHorzLines As Boolean
-            Get
-                Return _ShowHorzLines
-            End Get
-            Set(ByVal value As Boolean)
-                _ShowHorzLines = value
-                _Owner.ApplyOptions()
-            End Set
-        End Property
-
-        Public Property ShowVertLines As Boolean
-            Get
-                Return _ShowVertLines
-            End Get
-            Set(ByVal value As Boolean)
-                _ShowVertLines = value
-                _Owner.ApplyOptions()
-            End Set
-        End Property
+        Public Property ShowHorzLines As Boolean = True
+        Public Property ShowVertLines As Boolean = True
 
         Public Property ShowSummaryFooter As Boolean
             Get
@@ -310,16 +290,6 @@ Namespace DevExpress.XtraTreeList
             If _Rows.Count > 0 Then FocusedNode = _Rows(Math.Min(nextIndex, _Rows.Count - 1))
         End Sub
 
-        Friend Function FindColumn(ByVal columnID As Object) As TreeListColumn
-            If TypeOf columnID Is TreeListColumn Then
-                Return If(Columns.Contains(CType(columnID, TreeListColumn)), CType(columnID, TreeListColumn), Nothing)
-            ElseIf TypeOf columnID Is String Then
-                Return Columns(CStr(columnID))
-            ElseIf TypeOf columnID Is Integer AndAlso CInt(columnID) >= 0 AndAlso CInt(columnID) < Columns.Count Then
-                Return Columns(CInt(columnID))
-            End If
-            Return Nothing
-        End Function
 #End Region
 
 #Region "Focus and selection"
@@ -489,11 +459,7 @@ Namespace DevExpress.XtraTreeList
                 _Rows.Clear()
                 If _Grid.Columns.Count > 0 Then AddRows(Nodes)
                 For Each gridColumn As DataGridViewColumn In _Grid.Columns
-                    Select Case CType(gridColumn.Tag, TreeListColumn).SortOrder
-                        Case SortOrder.Ascending : gridColumn.HeaderCell.SortGlyphDirection = SortOrder.Ascending
-                        Case SortOrder.Descending : gridColumn.HeaderCell.SortGlyphDirection = SortOrder.Descending
-                        Case Else : gridColumn.HeaderCell.SortGlyphDirection = SortOrder.None
-                    End Select
+                    gridColumn.HeaderCell.SortGlyphDirection = CType(gridColumn.Tag, TreeListColumn).SortOrder
                 Next
                 _Grid.ClearSelection()
             Finally
@@ -555,15 +521,6 @@ Namespace DevExpress.XtraTreeList
 
         Friend Sub ApplyOptions()
             _Grid.MultiSelect = OptionsSelection.MultiSelect
-            If OptionsView.ShowHorzLines AndAlso OptionsView.ShowVertLines Then
-                _Grid.CellBorderStyle = DataGridViewCellBorderStyle.Single
-            ElseIf OptionsView.ShowHorzLines Then
-                _Grid.CellBorderStyle = DataGridViewCellBorderStyle.SingleHorizontal
-            ElseIf OptionsView.ShowVertLines Then
-                _Grid.CellBorderStyle = DataGridViewCellBorderStyle.SingleVertical
-            Else
-                _Grid.CellBorderStyle = DataGridViewCellBorderStyle.None
-            End If
             _Footer.Visible = OptionsView.ShowSummaryFooter
         End Sub
 #End Region

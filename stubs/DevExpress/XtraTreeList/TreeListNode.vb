@@ -42,17 +42,17 @@ Namespace DevExpress.XtraTreeList.Nodes
         End Property
 
         ''' <summary>
-        ''' The value in a column, given as the column, its field name or its index. A column that
-        ''' isn't in the tree reads as Nothing and takes no value.
+        ''' The value in a column. Nothing (no column, as Columns gives for an unknown field name)
+        ''' reads as Nothing and takes no value.
         ''' </summary>
         Default Public Property Item(ByVal columnID As Object) As Object
             Get
-                Dim column As TreeListColumn = _TreeList.FindColumn(columnID)
+                Dim column As TreeListColumn = TryCast(columnID, TreeListColumn)
                 If column Is Nothing Then Return Nothing
                 Return GetValue(column)
             End Get
             Set(ByVal value As Object)
-                Dim column As TreeListColumn = _TreeList.FindColumn(columnID)
+                Dim column As TreeListColumn = TryCast(columnID, TreeListColumn)
                 If column Is Nothing Then Return
                 _Values(column) = value
                 _TreeList.OnNodeValueChanged(Me, column)
