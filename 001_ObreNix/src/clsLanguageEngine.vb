@@ -328,6 +328,22 @@ Public Class clsLanguageEngine
                     End If
                 Next
             Next
+
+            ' Words no control above shows (Dialogs, Printouts, other forms) get rows of their own,
+            ' so that importing the sheet, which replaces the whole lexicon, gives them back.
+            For Each w As DataRow In tab.Rows
+                Dim Label As String = w("fDesktopLabel")
+                If dt.Select("ComponentName = '" & Label & "'").Length = 0 Then
+                    dr = dt.NewRow
+                    dr("ComponentName") = Label
+                    dr("DesignText") = ""
+                    For g As Integer = 2 To dt.Columns.Count - 1
+                        Dim rs() As dsLanguages.tLexiconRow = tab.Select("fCountryKey = " & Languages(g - 2) & " AND fDesktopLabel = '" & Label & "'")
+                        dr(g) = If(rs.Length > 0, rs(0).fWord, "")
+                    Next
+                    dt.Rows.Add(dr)
+                End If
+            Next
         End With
 
         ds.Tables.Add(dt)

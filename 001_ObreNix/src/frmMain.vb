@@ -72,6 +72,8 @@ Public Class frmMain
         btnUpdate.Enabled = GetAccessRight(UserDefined.AccessRights.WebUpdate)
         btnSelection.Enabled = GetAccessRight(UserDefined.AccessRights.Selection)
         btnConfiguration.Enabled = GetAccessRight(UserDefined.AccessRights.Configuration)
+        btnExportLanguages.Visible = GetAccessRight(21)
+        btnImportLanguage.Visible = GetAccessRight(21)
 
     End Sub
 

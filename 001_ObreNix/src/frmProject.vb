@@ -478,7 +478,7 @@ Public Class frmProject
 
     Private Sub frmProject_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         ' Running Load again refreshes captions. It also resets the project name and customer
-        ' fields to defaults and sets Saved to True.
+        ' fields to defaults and sets Saved to True when the project holds no fans.
         If clsLanguageEngine.LanguageUpdate Then
             Me.frmProject_Load(Nothing, Nothing)
         End If
@@ -535,8 +535,8 @@ Public Class frmProject
             colTotalPrice.Visible = False
         End If
         ' The defaults filled in above do not count as changes, so a fresh project closes or opens
-        ' without a prompt.
-        Saved = True
+        ' without a prompt; fans added before the load do.
+        Saved = Project.Fans.Count = 0
 
     End Sub
 

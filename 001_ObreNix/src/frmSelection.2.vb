@@ -84,6 +84,12 @@ Partial Public Class frmSelection
     ''' </summary>
     Private Sub frmSelection_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         System.Windows.Forms.Cursor.Current = Cursors.WaitCursor
+        ' ZedGraph makes the chart's window as it is built, before the group has one; Mono seats
+        ' such a window in its parent only if it is visible when the parent is shown, so the hidden
+        ' chart is seated again here, in front of the "Please Select A Fan" label.
+        grpQuickView.Controls.Remove(chtQuickView)
+        grpQuickView.Controls.Add(chtQuickView)
+        chtQuickView.BringToFront()
         Call ResetSelection()
         Call ResetPermissions()
         Call UpdateLanguages()
@@ -390,11 +396,11 @@ Partial Public Class frmSelection
             txtTemperature.EditValue = nd
 
         Else
-            ' The limit is checked in Celsius whatever unit is selected. Above 80 °C, 80 is
-            ' written into the box.
+            ' The limit is checked in Celsius whatever unit is selected. Above 80 °C, 80 °C in the
+            ' selected unit is written into the box, e.g. 176 when index 1 is selected.
             If Conversion.ChangeTemperatureUnit(tempTemperature, CType(Me.cmbTemperatureUnit.SelectedIndex, Constants.TemperatureUnit), Constants.TemperatureUnit.Celsius) > 80 Then
-                nd = 80
-                txtTemperature.EditValue = 80
+                nd = Conversion.ChangeTemperatureUnit(80, Constants.TemperatureUnit.Celsius, CType(Me.cmbTemperatureUnit.SelectedIndex, Constants.TemperatureUnit))
+                txtTemperature.EditValue = nd
             End If
         End If
 

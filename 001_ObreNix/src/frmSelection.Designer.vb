@@ -1145,6 +1145,7 @@ Partial Class frmSelection
         Me.Controls.Add(Me.barDockControlBottom)
         Me.Controls.Add(Me.barDockControlTop)
         Me.LookAndFeel.SkinName = "Money Twins"
+        Me.KeyPreview = True
         Me.Name = "frmSelection"
         Me.Text = "Selection"
         CType(Me.BarAndDockingController1, System.ComponentModel.ISupportInitialize).EndInit()

@@ -471,6 +471,12 @@ Public Class frmTechnical
         End If
     End Sub
 
+    Private Sub cmbFluidTempUnit_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbFluidTempUnit.SelectedIndexChanged
+        If Not (myFan Is Nothing) Then
+            myFan.MaximumTemperatureFluidUnit = cmbFluidTempUnit.SelectedIndex
+        End If
+    End Sub
+
     Private Sub txtZoneClassification_EditValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtZoneClassification.EditValueChanged
         If Not (myFan Is Nothing) Then
             myFan.ZoneClassification = txtZoneClassification.EditValue

@@ -78,7 +78,7 @@ Public Class rptChart
         'Dummy chart for scale purposes
         Dim objCharting As New ZedGraph.ZedGraphControl
         ' The control is never shown; it only gives the pane a large 1800 x 1800 canvas, matching
-        ' the GetMetafile size below.
+        ' the GetImage size below.
         With objCharting
             .Width = 1800
             .Height = 1800
@@ -152,7 +152,7 @@ Public Class rptChart
             .LangSystemCurveLabel = clsLanguageEngine.Lang("Charting.SystemCurveLabel", "")
         End With
 
-        ' Regenerate the Graph, this time, we need to create a totally new EMF image (not using screen)
+        ' Regenerate the Graph, this time, we need to create a totally new image (not using screen)
         Drabetec.Cheetah2.Tools.Charting.CreateGraph(objCharting, myFan, objChartOptions)
 
         ' Change colors
@@ -195,8 +195,8 @@ Public Class rptChart
                 End If
             Next
 
-            ' Charting - Export to Metafile
-            imgChart.Image = .MasterPane.GetMetafile(1800, 1800)
+            ' Charting - Export to an image (libgdiplus records nothing into a metafile)
+            imgChart.Image = .MasterPane.GetImage(1800, 1800, 96)
         End With
 
 

@@ -135,7 +135,7 @@ Public Class rptSummary
         celProjectName.Text = myFans.Name
         celProjectQuote.Text = myFans.QuoteNumber
         celDate.Text = myFans.ProjectDate
-        celNotes.Text = myFans.Notes
+        celNotes.Text = clsGlobal.ConvertLineBreaks(myFans.Notes)
         celContact.Text = myFans.Contact
         celCompany.Text = myFans.Company
         celAddress.Text = myFans.Address

@@ -68,6 +68,8 @@ Namespace DevExpress.XtraEditors
 
         Protected Sub New(ByVal editor As Control, ByVal properties As RepositoryItem)
             SetStyle(ControlStyles.SupportsTransparentBackColor, True)
+            ' Tab keys reach the hosted control; the editor itself takes no tab stop.
+            TabStop = False
             Me.Editor = editor
             _Properties = properties
             Controls.Add(editor)
@@ -728,6 +730,12 @@ Namespace DevExpress.XtraEditors
         Inherits PanelControl
 
         Public ReadOnly Property AppearanceCaption As New AppearanceObject
+        Private BoldFont As Font
+
+        Protected Overrides Sub OnFontChanged(ByVal e As EventArgs)
+            BoldFont = Nothing
+            MyBase.OnFontChanged(e)
+        End Sub
 
         Private ReadOnly Property CaptionHeight As Integer
             Get
@@ -753,7 +761,9 @@ Namespace DevExpress.XtraEditors
             Using b As New SolidBrush(back)
                 e.Graphics.FillRectangle(b, caption)
             End Using
-            TextRenderer.DrawText(e.Graphics, Text, If(AppearanceCaption.Font, New Font(Font, FontStyle.Bold)), New Rectangle(6, 0, Width - 8, CaptionHeight), If(Enabled, ForeColor, SystemColors.GrayText), TextFormatFlags.VerticalCenter Or TextFormatFlags.Left Or TextFormatFlags.EndEllipsis)
+            If BoldFont Is Nothing Then BoldFont = New Font(Font, FontStyle.Bold)
+            Dim fore As Color = If(AppearanceCaption.ForeColor.IsEmpty, ForeColor, AppearanceCaption.ForeColor)
+            TextRenderer.DrawText(e.Graphics, Text, If(AppearanceCaption.Font, BoldFont), New Rectangle(6, 0, Width - 8, CaptionHeight), If(Enabled, fore, SystemColors.GrayText), TextFormatFlags.VerticalCenter Or TextFormatFlags.Left Or TextFormatFlags.EndEllipsis)
             ControlPaint.DrawBorder(e.Graphics, ClientRectangle, SystemColors.ControlDark, ButtonBorderStyle.Solid)
             MyBase.OnPaint(e)
         End Sub
@@ -785,6 +795,7 @@ Namespace DevExpress.XtraEditors
         Public ReadOnly Property LookAndFeel As New UserLookAndFeel
 
         Public Sub New()
+            TabStop = False
             Controls.Add(List)
             AddHandler Items.Changed, AddressOf RefreshList
             AddHandler List.ItemCheck, Sub(s, e) If Not Syncing Then Items(e.Index).CheckState = e.NewValue

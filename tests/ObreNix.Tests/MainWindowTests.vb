@@ -14,6 +14,8 @@ Public Class MainWindowTests
                     Assert.Same(Main, Global.ObreNix.My.MyProject.Forms.frmSelection.MdiParent)
                     Main.btnProject.PerformClick()
                     Assert.Same(Main, Global.ObreNix.My.MyProject.Forms.frmProject.MdiParent)
+                    ' Its page is refused, so that no test reaches an outside address (see AboutTests).
+                    AddHandler Global.ObreNix.My.MyProject.Forms.frmAboutUs.webAbout.Navigating, Sub(s, e) e.Cancel = True
                     Main.btnAboutUs.PerformClick()
                     Assert.True(Global.ObreNix.My.MyProject.Forms.frmAboutUs.Visible)
                     Gui.AnswerNextDialog(Function(f)
@@ -21,8 +23,9 @@ Public Class MainWindowTests
                                              f.Close()
                                              Return True
                                          End Function)
+                    Dim Count = Gui.Answered.Count
                     Main.btnConfiguration.PerformClick()
-                    Assert.Equal(1, Gui.Answered.Count)
+                    Assert.Equal(Count + 1, Gui.Answered.Count)
                 End Sub)
     End Sub
 

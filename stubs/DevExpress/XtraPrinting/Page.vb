@@ -42,7 +42,7 @@ Namespace DevExpress.XtraPrinting
         ''' Draws the page on g from its origin, scaled by g's resolution. (Scaled by a transform,
         ''' not by PageUnit, which libgdiplus ignores; fonts are therefore given in world units.)
         ''' </summary>
-        Public Sub Draw(ByVal g As Graphics)
+        Private Sub Draw(ByVal g As Graphics)
             g.ScaleTransform(g.DpiX / 100.0F, g.DpiY / 100.0F)
             g.SmoothingMode = SmoothingMode.AntiAlias
             g.TextRenderingHint = TextRenderingHint.AntiAlias

@@ -45,7 +45,7 @@ Namespace DevExpress.XtraReports.UI
     End Class
 
     ''' <summary>
-    ''' A picture placed in its box as Sizing says.
+    ''' A picture, zoomed into its box when Sizing is ZoomImage, else at its own size in the top-left corner.
     ''' </summary>
     Public Class XRPictureBox
         Inherits XRControl
@@ -56,21 +56,13 @@ Namespace DevExpress.XtraReports.UI
         Friend Overrides Sub Print(ByVal page As Page, ByVal bounds As RectangleF)
             Dim img As Image = Image
             If img Is Nothing Then Return
-            ' Natural size in hundredths of an inch.
-            Dim natural As New SizeF(img.Width * 100.0F / img.HorizontalResolution, img.Height * 100.0F / img.VerticalResolution)
-            Dim target As RectangleF
-            Select Case Sizing
-                Case ImageSizeMode.StretchImage
-                    target = bounds
-                Case ImageSizeMode.ZoomImage, ImageSizeMode.Squeeze
-                    Dim k As Single = Math.Min(bounds.Width / natural.Width, bounds.Height / natural.Height)
-                    If Sizing = ImageSizeMode.Squeeze Then k = Math.Min(k, 1.0F)
-                    target = Centered(bounds, New SizeF(natural.Width * k, natural.Height * k))
-                Case ImageSizeMode.CenterImage
-                    target = Centered(bounds, natural)
-                Case Else
-                    target = New RectangleF(bounds.Location, natural)
-            End Select
+            ' Natural size in hundredths of an inch, zoomed (keeping its proportions) and centred.
+            Dim target As New RectangleF(bounds.Location, New SizeF(img.Width * 100.0F / img.HorizontalResolution, img.Height * 100.0F / img.VerticalResolution))
+            If Sizing = ImageSizeMode.ZoomImage Then
+                Dim k As Single = Math.Min(bounds.Width / target.Width, bounds.Height / target.Height)
+                target.Size = New SizeF(target.Width * k, target.Height * k)
+                target.Offset((bounds.Width - target.Width) / 2, (bounds.Height - target.Height) / 2)
+            End If
             page.Add(Sub(g)
                          Dim state As Drawing2D.GraphicsState = g.Save()
                          g.SetClip(bounds)
@@ -78,10 +70,6 @@ Namespace DevExpress.XtraReports.UI
                          g.Restore(state)
                      End Sub)
         End Sub
-
-        Private Shared Function Centered(ByVal bounds As RectangleF, ByVal size As SizeF) As RectangleF
-            Return New RectangleF(bounds.X + (bounds.Width - size.Width) / 2, bounds.Y + (bounds.Height - size.Height) / 2, size.Width, size.Height)
-        End Function
     End Class
 
     ''' <summary>
@@ -104,12 +92,6 @@ Namespace DevExpress.XtraReports.UI
                                                 Return If(fmt = "", created.ToString(), String.Format(fmt, created))
                                             Case PageInfo.NumberOfTotal
                                                 Return String.Format(If(fmt = "", "{0} / {1}", fmt), page.Number, page.Total)
-                                            Case PageInfo.Total
-                                                Return String.Format(If(fmt = "", "{0}", fmt), page.Total)
-                                            Case PageInfo.UserName
-                                                Return Environment.UserName
-                                            Case PageInfo.None
-                                                Return fmt
                                             Case Else
                                                 Return String.Format(If(fmt = "", "{0}", fmt), page.Number)
                                         End Select

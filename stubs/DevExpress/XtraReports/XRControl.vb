@@ -219,6 +219,29 @@ Namespace DevExpress.XtraReports.UI
 
 #Region "Drawing"
 
+        Private Shared ReadOnly Measure As Graphics = Graphics.FromImage(New Bitmap(1, 1))
+
+        ''' <summary>
+        ''' The height the control prints at: a multiline control that can grow is as tall as its
+        ''' text at its width.
+        ''' </summary>
+        Friend Overridable Function GrownHeight() As Single
+            If Not (CanGrow AndAlso Multiline) OrElse String.IsNullOrEmpty(Text) Then Return HeightF
+            Dim bounds As New RectangleF(0, 0, WidthF, HeightF)
+            Dim textBounds As RectangleF = Padding.Deflate(bounds)
+            Using textFont As Font = PrintFont()
+                Dim needed As SizeF = Measure.MeasureString(Text, textFont, CInt(textBounds.Width), StringFormat.GenericTypographic)
+                Return Math.Max(HeightF, needed.Height + bounds.Height - textBounds.Height)
+            End Using
+        End Function
+
+        ''' <summary>
+        ''' The font in hundredths of an inch, for the page's scale transform.
+        ''' </summary>
+        Private Function PrintFont() As Font
+            Return New Font(Font.FontFamily, Font.SizeInPoints * 100.0F / 72.0F, Font.Style, GraphicsUnit.World)
+        End Function
+
         ''' <summary>
         ''' Draws the control on the page inside bounds (page coordinates, hundredths of an inch).
         ''' </summary>
@@ -233,8 +256,7 @@ Namespace DevExpress.XtraReports.UI
         ''' with the appearance the control has now.
         ''' </summary>
         Friend Sub PrintText(ByVal page As Page, ByVal bounds As RectangleF, ByVal getText As Func(Of String))
-            ' Font size in hundredths of an inch, for the page's scale transform.
-            Dim textFont As New Font(Font.FontFamily, Font.SizeInPoints * 100.0F / 72.0F, Font.Style, GraphicsUnit.World)
+            Dim textFont As Font = PrintFont()
             Dim fore As Color = ForeColor
             Dim back As Color = BackColor
             Dim align As TextAlignment = TextAlignment

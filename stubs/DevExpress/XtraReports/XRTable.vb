@@ -28,10 +28,17 @@ Namespace DevExpress.XtraReports.UI
             Return Rows.Sum(Function(r) r.Weight)
         End Function
 
+        ''' <summary>
+        ''' The rows' heights, each grown to its tallest cell.
+        ''' </summary>
+        Friend Overrides Function GrownHeight() As Single
+            Return Rows.Sum(Function(r) r.GrownHeight())
+        End Function
+
         Friend Overrides Sub Print(ByVal page As Page, ByVal bounds As RectangleF)
             Dim y As Single = bounds.Top
             For Each row As XRTableRow In Rows
-                Dim h As Single = row.HeightF
+                Dim h As Single = row.GrownHeight()
                 If row.Visible Then
                     Dim x As Single = bounds.Left
                     For Each cell As XRTableCell In row.Cells
@@ -63,6 +70,13 @@ Namespace DevExpress.XtraReports.UI
 
         Friend Function CellWeights() As Double
             Return Cells.Sum(Function(c) c.Weight)
+        End Function
+
+        ''' <summary>
+        ''' The row's height, grown to its tallest cell.
+        ''' </summary>
+        Friend Overrides Function GrownHeight() As Single
+            Return Cells.Where(Function(c) c.Visible).Select(Function(c) c.GrownHeight()).Concat({HeightF}).Max()
         End Function
 
         ''' <summary>

@@ -54,7 +54,7 @@ Namespace DevExpress.XtraReports.UI
         Private myPaperKind As PaperKind = PaperKind.Letter
 
         ''' <summary>
-        ''' Setting A4 or Letter sets the page size, turned as Landscape says.
+        ''' Setting A4 sets the page size, turned as Landscape says.
         ''' </summary>
         Public Property PaperKind As PaperKind
             Get
@@ -62,14 +62,10 @@ Namespace DevExpress.XtraReports.UI
             End Get
             Set(ByVal value As PaperKind)
                 myPaperKind = value
-                Dim s As Size
-                Select Case value
-                    Case PaperKind.A4 : s = New Size(827, 1169)
-                    Case PaperKind.Letter : s = New Size(850, 1100)
-                    Case Else : Return
-                End Select
-                PageWidth = If(myLandscape, s.Height, s.Width)
-                PageHeight = If(myLandscape, s.Width, s.Height)
+                If value = PaperKind.A4 Then
+                    PageWidth = If(myLandscape, 1169, 827)
+                    PageHeight = If(myLandscape, 827, 1169)
+                End If
             End Set
         End Property
 
@@ -140,22 +136,28 @@ Namespace DevExpress.XtraReports.UI
 
         ''' <summary>
         ''' Prints a band at the current position; a control that no longer fits above the page
-        ''' footer starts a new page, and the controls below it follow it there.
+        ''' footer starts a new page, and the controls below it follow it there. A control grown to
+        ''' hold its text pushes the controls below it down by as much.
         ''' </summary>
         Private Sub PrintBand(ByVal band As Band)
             If band Is Nothing Then Return
             Dim offset As Single = 0
             Dim startY As Single = myY
+            Dim bottom As Single = band.BandHeight()
+            Dim growth As New List(Of PointF)
             For Each c As XRControl In band.Controls.Where(Function(x) x.Visible).OrderBy(Function(x) x.LocationFloat.Y).ToList()
-                Dim top As Single = c.LocationFloat.Y
-                If startY + top - offset + c.HeightF > BodyBottom() AndAlso (top > offset OrElse startY > myBodyTop) Then
+                Dim top As Single = c.LocationFloat.Y + growth.Where(Function(p) p.X <= c.LocationFloat.Y).Sum(Function(p) p.Y)
+                Dim height As Single = c.GrownHeight()
+                If height > c.HeightF Then growth.Add(New PointF(c.LocationFloat.Y + c.HeightF, height - c.HeightF))
+                bottom = Math.Max(bottom, top + height)
+                If startY + top - offset + height > BodyBottom() AndAlso (top > offset OrElse startY > myBodyTop) Then
                     NewPage(True)
                     startY = myY
                     offset = top
                 End If
-                c.Print(myPage, New RectangleF(Margins.Left + c.LocationFloat.X, startY + top - offset, c.WidthF, c.HeightF))
+                c.Print(myPage, New RectangleF(Margins.Left + c.LocationFloat.X, startY + top - offset, c.WidthF, height))
             Next
-            myY = Math.Min(startY + band.BandHeight() - offset, BodyBottom())
+            myY = Math.Min(startY + bottom - offset, BodyBottom())
         End Sub
 
 #End Region

@@ -1,0 +1,71 @@
+Imports Drabetec.Cheetah2.ObreNix
+
+Public Class LanguageTests
+
+    ''' <summary>Answers the next file dialog with the file name and its Save or Open button.</summary>
+    Private Shared Sub AnswerFileDialog(ByVal FileName As String, ByVal ButtonText As String)
+        Gui.AnswerNextDialog(Function(f)
+                                 Dim Button = Gui.AllControls(f).OfType(Of Button).FirstOrDefault(Function(b) b.Text.Replace("&", "") = ButtonText)
+                                 If Button Is Nothing Then Return False
+                                 ' The second combo of Mono's file dialog is the file name box.
+                                 Gui.AllControls(f).OfType(Of ComboBox).ElementAt(1).Text = FileName
+                                 Button.PerformClick()
+                                 Return True
+                             End Function)
+    End Sub
+
+    Private Shared Function Words() As dsLanguages.tLexiconDataTable
+        Dim Table As New dsLanguages.tLexiconDataTable
+        Using Adapter As New dsLanguagesTableAdapters.tLexiconTableAdapter
+            Adapter.FillByAll(Table)
+        End Using
+        Return Table
+    End Function
+
+    ''' <summary>Runs Body and puts the database back as it was, since an import rewrites the lexicon.</summary>
+    Private Shared Sub KeepingTheDatabase(ByVal Body As Action)
+        Dim Db = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Data", "ObreNix.db")
+        Words()
+        IO.File.Copy(Db, Db & ".keep", True)
+        Try
+            Body()
+        Finally
+            IO.File.Copy(Db & ".keep", Db, True)
+            IO.File.Delete(Db & ".keep")
+            clsLanguageEngine.InitialiseLanguageEngine()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Spreadsheet_ExportedAndImportedFromTheMainWindowReplacesTheLexiconWhole()
+        Gui.Run(Sub()
+                    Dim Main = Gui.MainWindow()
+                    Dim Sheet = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString() & ".xml")
+                    KeepingTheDatabase(
+                        Sub()
+                            Dim Before = Words()
+                            AnswerFileDialog(Sheet, "Save")
+                            Main.btnExportLanguages.PerformClick()
+                            Dim Text = IO.File.ReadAllText(Sheet)
+                            Assert.Contains("<?mso-application", Text)
+                            Assert.Contains(">ComponentName</Data></Cell><Cell ss:StyleID=""s71""><Data ss:Type=""String"">DesignText</Data></Cell><Cell ss:StyleID=""s71""><Data ss:Type=""String"">English</Data></Cell><Cell ss:StyleID=""s71""><Data ss:Type=""String"">French</Data>", Text)
+                            ' A control of a form: name, design text, then one word per language.
+                            Assert.Contains("frmMain.btnUpdate</Data></Cell><Cell><Data ss:Type=""String"">Update</Data></Cell><Cell><Data ss:Type=""String"">Update</Data></Cell><Cell><Data ss:Type=""String"">Mise à jour</Data>", Text)
+                            IO.File.WriteAllText(Sheet, Text.Replace(">Mise à jour<", ">Actualiser<"))
+
+                            AnswerFileDialog(Sheet, "Open")
+                            Main.btnImportLanguage.PerformClick()
+                            Dim After = Words()
+                            Assert.Equal(Before.Count, After.Count)
+                            Assert.Equal(1, After.Select("fWord = 'Actualiser' AND fCountryKey = 1 AND fDesktopLabel = 'frmMain.btnUpdate'").Length)
+                            ' Words no control shows come back too.
+                            For Each Label In {"Dialogs.ConfirmQuit", "Printouts.cellGridPrice", "frmTechnical.SoundOverall"}
+                                Assert.Equal(Before.Select("fDesktopLabel = '" & Label & "'").Select(Function(r) r("fWord")),
+                                             After.Select("fDesktopLabel = '" & Label & "'").Select(Function(r) r("fWord")))
+                            Next
+                            IO.File.Delete(Sheet)
+                        End Sub)
+                End Sub)
+    End Sub
+
+End Class
