@@ -25,6 +25,8 @@ Public Class LicenceFile
 
         Public Function AsString(Optional ByVal FailValue As String = Nothing) As String
             Try
+                ' A key the licence lacks reads as "", which takes the fallback as the other types do.
+                If Item = "" AndAlso FailValue IsNot Nothing Then Return FailValue
                 Return Item
             Catch ex As Exception
                 Return FailValue

@@ -3,8 +3,8 @@ Imports System.Configuration
 Public Class ConfigurationTests
 
     ''' <summary>
-    ''' Runs Body and puts every setting back as it was (saved, and the language reapplied to the
-    ''' open forms), since the configuration saves what it changes.
+    ''' Runs Body and puts every setting back as it was, saved and passed on to the open forms as the
+    ''' configuration's Save does, since the configuration saves what it changes.
     ''' </summary>
     Friend Shared Sub KeepingTheSettings(ByVal Body As Action)
         Dim Settings = Global.ObreNix.My.MySettings.Default
@@ -18,18 +18,29 @@ Public Class ConfigurationTests
             Settings.Save()
             clsLanguageEngine.InitialiseLanguageEngine()
             clsLanguageEngine.UpdateForms()
+            Global.ObreNix.My.MyProject.Forms.frmSelection.ResetSelection()
+            Global.ObreNix.My.MyProject.Forms.frmPrintOptions.ReloadSettings()
         End Try
     End Sub
 
-    ''' <summary>Opens the configuration from the main window and hands the form to Use.</summary>
+    ''' <summary>
+    ''' Opens the configuration from the main window and hands the form to Use; what Use throws is
+    ''' thrown once the form is closed.
+    ''' </summary>
     Private Shared Sub WithConfiguration(ByVal Use As Action(Of frmConfig))
+        Dim Failure As Exception = Nothing
         Gui.AnswerNextDialog(Function(f)
                                  If TypeOf f IsNot frmConfig Then Return False
-                                 Use(CType(f, frmConfig))
+                                 Try
+                                     Use(CType(f, frmConfig))
+                                 Catch ex As Exception
+                                     Failure = ex
+                                 End Try
                                  If f.Visible Then f.Close()
                                  Return True
                              End Function)
         Gui.MainWindow().btnConfiguration.PerformClick()
+        If Failure IsNot Nothing Then Throw New Exception(Failure.Message, Failure)
     End Sub
 
     <Fact>

@@ -38,7 +38,18 @@ Public Module Gui
                               Done.Set()
                           End Try
                       End Sub)
-            Done.Wait()
+            If Not Done.Wait(TimeSpan.FromSeconds(120)) Then
+                ' A dialog nobody answered: close it so the next tests can run, and fail this one.
+                Dim Left As New List(Of String)
+                For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                    If f.Modal Then
+                        Left.Add(f.Text)
+                        f.BeginInvoke(New Action(AddressOf f.Close))
+                    End If
+                Next
+                Done.Wait(TimeSpan.FromSeconds(10))
+                Throw New TimeoutException("Dialog left open: " & String.Join(", ", Left))
+            End If
         End Using
         If Failure IsNot Nothing Then Throw New Exception(Failure.Message, Failure)
     End Sub

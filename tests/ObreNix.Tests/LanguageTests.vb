@@ -48,9 +48,15 @@ Public Class LanguageTests
                             Main.btnExportLanguages.PerformClick()
                             Dim Text = IO.File.ReadAllText(Sheet)
                             Assert.Contains("<?mso-application", Text)
-                            Assert.Contains(">ComponentName</Data></Cell><Cell ss:StyleID=""s71""><Data ss:Type=""String"">DesignText</Data></Cell><Cell ss:StyleID=""s71""><Data ss:Type=""String"">English</Data></Cell><Cell ss:StyleID=""s71""><Data ss:Type=""String"">French</Data>", Text)
-                            ' A control of a form: name, design text, then one word per language.
-                            Assert.Contains("frmMain.btnUpdate</Data></Cell><Cell><Data ss:Type=""String"">Update</Data></Cell><Cell><Data ss:Type=""String"">Update</Data></Cell><Cell><Data ss:Type=""String"">Mise à jour</Data>", Text)
+                            Dim Doc As New Xml.XmlDocument
+                            Doc.LoadXml(Text)
+                            Dim Ns As New Xml.XmlNamespaceManager(Doc.NameTable)
+                            Ns.AddNamespace("ss", "urn:schemas-microsoft-com:office:spreadsheet")
+                            Dim Rows = Doc.SelectNodes("//ss:Row", Ns).Cast(Of Xml.XmlNode).Select(Function(r) String.Join("|", r.SelectNodes("ss:Cell", Ns).Cast(Of Xml.XmlNode).Select(Function(c) c.InnerText))).ToList()
+                            ' A row per control: name, design text, then one word per language.
+                            Assert.Equal("ComponentName|DesignText|English|French", Rows(0))
+                            Assert.Contains("frmMain.btnUpdate|Update|Update|Mise à jour", Rows)
+                            Assert.Contains("frmConfig.grpConfigUserDetails|User Details||", Rows)
                             IO.File.WriteAllText(Sheet, Text.Replace(">Mise à jour<", ">Actualiser<"))
 
                             AnswerFileDialog(Sheet, "Open")
@@ -64,6 +70,32 @@ Public Class LanguageTests
                                              After.Select("fDesktopLabel = '" & Label & "'").Select(Function(r) r("fWord")))
                             Next
                             IO.File.Delete(Sheet)
+                        End Sub)
+                End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Lang_FallsBackToTheDefaultTextThenToTheKey()
+        Gui.Run(Sub()
+                    Gui.MainWindow()
+                    ConfigurationTests.KeepingTheSettings(
+                        Sub()
+                            Global.ObreNix.My.MySettings.Default.Language = Language.French
+                            clsLanguageEngine.InitialiseLanguageEngine()
+                            Assert.Equal("Voulez-vous vraiment quitter ObreNix ?", clsLanguageEngine.Lang("Dialogs.ConfirmQuit", "Quit?"))
+                            Assert.Equal("Quit?", clsLanguageEngine.Lang("Dialogs.NoSuchWord", "Quit?"))
+                            Assert.Equal("Dialogs.NoSuchWord", clsLanguageEngine.Lang("Dialogs.NoSuchWord"))
+                            ' A control without a word keeps its design text.
+                            Using Form As New frmConfig
+                                clsLanguageEngine.ProcessLanguage(Form)
+                                Assert.Equal("User Details", Form.grpConfigUserDetails.Text)
+                            End Using
+                            clsLanguageEngine.ShowLabels = True
+                            Try
+                                Assert.Equal("Dialogs.ConfirmQuit", clsLanguageEngine.Lang("Dialogs.ConfirmQuit", "Quit?"))
+                            Finally
+                                clsLanguageEngine.ShowLabels = False
+                            End Try
                         End Sub)
                 End Sub)
     End Sub

@@ -65,7 +65,14 @@ Public Class MainWindowTests
     Public Sub Closing_AsksFirstAndCancelKeepsTheWindow()
         Gui.Run(Sub()
                     Dim Main = Gui.MainWindow()
-                    Gui.ClickInNextDialog("Cancel")
+                    ' A project with unsaved changes asks first (Yes, No, Cancel): Cancel keeps it too.
+                    Gui.AnswerNextDialog(Function(f)
+                                             Dim Buttons = Gui.AllControls(f).OfType(Of Button).ToList()
+                                             Dim Cancel = Buttons.FirstOrDefault(Function(b) b.Text = "Cancel")
+                                             If Cancel Is Nothing Then Return False
+                                             Cancel.PerformClick()
+                                             Return Not Buttons.Any(Function(b) b.Text = "No")
+                                         End Function)
                     Main.Close()
                     Assert.Contains(clsLanguageEngine.Lang("Dialogs.ConfirmQuit", ""), Gui.Answered.Last())
                     Assert.True(Main.Visible)

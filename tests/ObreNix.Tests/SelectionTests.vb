@@ -8,7 +8,7 @@ Imports DevExpress.XtraTreeList.Nodes
 Public Class SelectionTests
 
     ''' <summary>The selection page opened from the toolbar and reset, with the duty typed in.</summary>
-    Friend Shared Function OpenSelection(ByVal Volume As String, ByVal Pressure As String) As frmSelection
+    Private Shared Function OpenSelection(ByVal Volume As String, ByVal Pressure As String) As frmSelection
         Gui.MainWindow().btnSelection.PerformClick()
         Dim Sel = Global.ObreNix.My.MyProject.Forms.frmSelection
         Sel.btnReset.PerformClick()
@@ -18,7 +18,7 @@ Public Class SelectionTests
     End Function
 
     ''' <summary>The values of a column as the results tree shows them, top row first.</summary>
-    Friend Shared Function Shown(ByVal Sel As frmSelection, ByVal Column As TreeListColumn) As List(Of Object)
+    Private Shared Function Shown(ByVal Sel As frmSelection, ByVal Column As TreeListColumn) As List(Of Object)
         Dim Grid = Sel.tregrdResults.Controls.OfType(Of DataGridView).First()
         Dim Index = Grid.Columns.Cast(Of DataGridViewColumn).First(Function(c) c.Tag Is Column).Index
         Return Grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(Index).Value).ToList()
@@ -29,21 +29,22 @@ Public Class SelectionTests
         Return Shown(Sel, Sel.colVentilator).Cast(Of String).ToList()
     End Function
 
+    ''' <summary>Mono's window layer, whose internal calls the two helpers below use.</summary>
+    Private Shared ReadOnly XplatUI As Type = GetType(Control).Assembly.GetType("System.Windows.Forms.XplatUI")
+
     ''' <summary>
-    ''' The window the chart is drawn in sits in the quick-view group (Mono parks a window made
-    ''' before its parent's elsewhere, where it is never seen).
+    ''' The parent of the chart's window as the window system has it: the quick-view group when the
+    ''' chart can be seen (Mono parks a window made before its parent's out of sight).
     ''' </summary>
     Private Shared Function ChartWindowParent(ByVal Sel As frmSelection) As IntPtr
-        Dim XplatUI = GetType(Control).Assembly.GetType("System.Windows.Forms.XplatUI")
         Return CType(XplatUI.GetMethod("GetParent", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).Invoke(Nothing, {Sel.chtQuickView.Handle, False}), IntPtr)
     End Function
 
     ''' <summary>
-    ''' Queues a key press for the control, as the keyboard does: it comes in when the program next
-    ''' handles its messages.
+    ''' Queues a key message for the control (key down, or &amp;H101 key up), as the keyboard does: it
+    ''' comes in when the program next handles its messages.
     ''' </summary>
     Private Shared Sub PressKey(ByVal Target As Control, ByVal Key As Keys, Optional ByVal Message As Integer = &H100)
-        Dim XplatUI = GetType(Control).Assembly.GetType("System.Windows.Forms.XplatUI")
         Dim Msg = GetType(Control).Assembly.GetType("System.Windows.Forms.Msg")
         Dim Post = XplatUI.GetMethod("PostMessage", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static, Nothing, {GetType(IntPtr), Msg, GetType(IntPtr), GetType(IntPtr)}, Nothing)
         Post.Invoke(Nothing, {Target.Handle, [Enum].ToObject(Msg, Message), New IntPtr(Key), IntPtr.Zero})
@@ -78,11 +79,42 @@ Public Class SelectionTests
                     Dim Operating = Sel.chtQuickView.GraphPane.CurveList.Cast(Of ZedGraph.CurveItem).Single(Function(c) "OperatingPoint".Equals(c.Tag))
                     Assert.Equal(Best.SelectionVolume, Operating.Points(0).X)
                     Assert.Equal(500.0, Operating.Points(0).Y, 0)
+                    Dim FirstPoint = Sel.chtQuickView.GraphPane.CurveList(0).Points(0).Y
+                    Sel.tregrdResults.FocusedNode = Sel.tregrdResults.Nodes.Cast(Of TreeListNode).First(Function(n) n.Tag IsNot Best)
+                    Assert.NotEqual(FirstPoint, Sel.chtQuickView.GraphPane.CurveList(0).Points(0).Y)
+                    Sel.tregrdResults.FocusedNode = Sel.tregrdResults.Nodes.Cast(Of TreeListNode).First(Function(n) n.Tag Is Best)
 
                     Sel.btnAddToProject.PerformClick()
                     Dim Prj = Global.ObreNix.My.MyProject.Forms.frmProject
                     Assert.True(Prj.Visible)
                     Assert.Equal(Best.Description, CType(Prj.tlProject.Nodes.Cast(Of TreeListNode).Last().Tag, ObreNixFan).Description)
+
+                    ' A changed duty clears the results it no longer matches.
+                    Sel.txtVolume.Text = "2.5"
+                    Assert.Empty(Found(Sel))
+                    Assert.False(Sel.chtQuickView.Visible)
+                End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Select_TakesTheDutyInTheUnitsChosen()
+        Gui.Run(Sub()
+                    Dim Sel = OpenSelection("2", "500")
+                    Sel.btnSelect.PerformClick()
+                    Dim Fans = Found(Sel)
+                    Dim Speeds = Shown(Sel, Sel.colSpeed)
+
+                    Sel.txtVolume.Text = "7200"
+                    Sel.cmbVolumeUnit.EditValue = CShort(Drabetec.Cheetah2.Constants.VolumeUnit.CubicMetresPerHour)
+                    Sel.txtPressure.Text = "50.9858"
+                    Sel.cmbPressureUnit.EditValue = CShort(Drabetec.Cheetah2.Constants.PressureUnit.MillimetresWaterColumn)
+                    Sel.btnSelect.PerformClick()
+                    Assert.Equal(Fans, Found(Sel))
+                    Assert.Equal(Speeds, Shown(Sel, Sel.colSpeed))
+                    Assert.All(Shown(Sel, Sel.colFlow), Sub(v) Assert.Equal(7200.0, CDbl(v), 0))
+                    Assert.All(Shown(Sel, Sel.colStaticPressure), Sub(v) Assert.Equal(51.0, CDbl(v), 0))
+                    Assert.EndsWith("(m³/h)", Sel.colFlow.Caption)
+                    Assert.EndsWith("(mmWC)", Sel.colStaticPressure.Caption)
                 End Sub)
     End Sub
 
@@ -168,20 +200,20 @@ Public Class SelectionTests
                         Assert.Equal("1.5", Sel.txtCalcDensity.Text)
                         Sel.btnSelect.PerformClick()
                         Assert.Equal(1.5, CType(Sel.tregrdResults.FocusedNode.Tag, ObreNixFan).SelectionInformation.Conditions.CalculatedDensity)
-
+                    Finally
+                        ' Cleared, the density is computed from the conditions again.
                         Sel.txtCalcDensity.Focus()
                         Sel.txtCalcDensity.Text = ""
                         PressKey(Sel.txtCalcDensity.Controls(0), Keys.Back, &H101)
                         Gui.Pump()
                         Sel.txtVolume.Focus()
-                        Assert.False(Sel.lblCalcDensity.Font.Bold)
-                        Assert.Equal("1.12", Sel.txtCalcDensity.Text)
-                    Finally
                         Using Adapter As New dsObreNixTableAdapters.tAccessTableAdapter
                             Adapter.Fill(Main.Access)
                         End Using
                         Sel.ResetPermissions()
                     End Try
+                    Assert.False(Sel.lblCalcDensity.Font.Bold)
+                    Assert.Equal("1.12", Sel.txtCalcDensity.Text)
                 End Sub)
     End Sub
 

@@ -71,6 +71,9 @@ Public Class TechnicalTests
                     Dim Tech = ProjectSteps.OpenTechnical("2", "500", "AXP-500")
                     Dim Fan = Tech.myFan
                     Dim FreeSpeed = Fan.SelectionSpeed
+                    Tech.cmbMotor.EditValue = 1
+                    Assert.Same(Fan.Motors(1), Fan.Motors.ActiveMotor)
+                    Assert.Equal(FreeSpeed, Fan.SelectionSpeed, 6)
 
                     ' An axial fan on its motor's shaft turns at the motor's speed.
                     Tech.cmbDriveType.EditValue = Drabetec.Cheetah2.Constants.DriveType.Motor_AxialDirect

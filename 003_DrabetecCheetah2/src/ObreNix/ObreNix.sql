@@ -9,9 +9,9 @@ CREATE TABLE tVersion (fVersionId INTEGER PRIMARY KEY, fDatabaseVersion TEXT NOT
 INSERT INTO tVersion VALUES (1, '1.0.0', '2025-01-06');
 
 -- Access rights: one row per case the program asks (frmMain.GetAccessRight), one column per
--- licence user level. Cases 0-3 and 20: main window buttons (UserDefined.AccessRights; 3 also
--- opens the program update settings); 4-19: selection; 22-42: configuration; 43-54: technical
--- sheet; 21: the languages spreadsheet export and import of the main window.
+-- licence user level. Cases 0-3, 20 and 21: main window buttons (UserDefined.AccessRights; 3 also
+-- opens the program update settings; 21 shows the languages spreadsheet export and import);
+-- 4-19: selection; 22-42: configuration; 43-54: technical sheet.
 CREATE TABLE tAccess (fCase INTEGER PRIMARY KEY, fLevel0 BOOLEAN NOT NULL, fLevel1 BOOLEAN NOT NULL,
   fLevel2 BOOLEAN NOT NULL, fLevel3 BOOLEAN NOT NULL, fLevel4 BOOLEAN NOT NULL, fLevel5 BOOLEAN NOT NULL);
 WITH RECURSIVE c(n) AS (SELECT 0 UNION ALL SELECT n + 1 FROM c WHERE n < 54)
