@@ -36,6 +36,19 @@ Friend Module ProjectSteps
         Return Gui.MainWindow().MdiChildren.OfType(Of frmTechnical).Single(Function(t) t.myFan Is Sel.tregrdResults.FocusedNode.Tag)
     End Function
 
+    ''' <summary>Opens the technical sheet of the selected fan and saves every accessory of its range to it.</summary>
+    Function OpenTechnicalWithAllAccessories(ByVal Volume As String, ByVal Pressure As String, ByVal Description As String) As frmTechnical
+        Dim Tech = OpenTechnical(Volume, Pressure, Description)
+        Gui.AnswerNextDialog(Function(f)
+                                 If TypeOf f IsNot frmAccessories Then Return False
+                                 CType(f, frmAccessories).btnAll.PerformClick()
+                                 CType(f, frmAccessories).btnSave.PerformClick()
+                                 Return True
+                             End Function)
+        Tech.btnAccessories.PerformClick()
+        Return Tech
+    End Function
+
     ''' <summary>Answers the next file dialog: types the file name and clicks the button.</summary>
     Sub AnswerFileDialog(ByVal FileName As String, ByVal ButtonText As String)
         Gui.AnswerNextDialog(Function(f)
@@ -75,14 +88,7 @@ Public Class ProjectTests
     Public Sub Project_SavesItsFansAndOpensThemAgainWhole()
         Gui.Run(Sub()
                     NewProject()
-                    Dim Tech = OpenTechnical("2", "500", "CBR-500")
-                    Gui.AnswerNextDialog(Function(f)
-                                             If TypeOf f IsNot frmAccessories Then Return False
-                                             CType(f, frmAccessories).btnAll.PerformClick()
-                                             CType(f, frmAccessories).btnSave.PerformClick()
-                                             Return True
-                                         End Function)
-                    Tech.btnAccessories.PerformClick()
+                    Dim Tech = OpenTechnicalWithAllAccessories("2", "500", "CBR-500")
                     Tech.txtNatureConveyedFluid.EditValue = "Flue gas"
                     Tech.btnAddtoProject.PerformClick()
                     Tech.Close()
@@ -127,14 +133,7 @@ Public Class ProjectTests
     Public Sub Edits_RecalculateTotalsAndANegativePriceReadsEnquire()
         Gui.Run(Sub()
                     NewProject()
-                    Dim Tech = OpenTechnical("2", "500", "CBR-500")
-                    Gui.AnswerNextDialog(Function(f)
-                                             If TypeOf f IsNot frmAccessories Then Return False
-                                             CType(f, frmAccessories).btnAll.PerformClick()
-                                             CType(f, frmAccessories).btnSave.PerformClick()
-                                             Return True
-                                         End Function)
-                    Tech.btnAccessories.PerformClick()
+                    Dim Tech = OpenTechnicalWithAllAccessories("2", "500", "CBR-500")
                     Tech.btnAddtoProject.PerformClick()
                     Tech.Close()
                     Dim Prj = Global.ObreNix.My.MyProject.Forms.frmProject
@@ -164,14 +163,7 @@ Public Class ProjectTests
     Public Sub Delete_RemovesTheFocusedRowOrEveryFanAfterAskingFirst()
         Gui.Run(Sub()
                     NewProject()
-                    Dim Tech = OpenTechnical("2", "500", "CBR-500")
-                    Gui.AnswerNextDialog(Function(f)
-                                             If TypeOf f IsNot frmAccessories Then Return False
-                                             CType(f, frmAccessories).btnAll.PerformClick()
-                                             CType(f, frmAccessories).btnSave.PerformClick()
-                                             Return True
-                                         End Function)
-                    Tech.btnAccessories.PerformClick()
+                    Dim Tech = OpenTechnicalWithAllAccessories("2", "500", "CBR-500")
                     Tech.btnAddtoProject.PerformClick()
                     Tech.Close()
                     Dim Prj = AddFan("2", "500", "CPL-450")
