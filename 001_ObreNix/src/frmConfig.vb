@@ -419,6 +419,7 @@ Public Class frmConfig
 
         ' This must run after the conversion, so the next change converts from the unit now shown.
         SoundDistance = cmbSoundDistance.SelectedIndex
+        lblConfigSoundDistanceUnit.Text = cmbSoundDistance.Text
 
     End Sub
 

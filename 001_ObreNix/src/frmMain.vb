@@ -137,7 +137,9 @@ Public Class frmMain
             ' This keeps the main window unusable while the licence key dialog is open.
             Me.Enabled = False
             frmLicenceKey.Licence = Licence
-            If frmLicenceKey.ShowDialog = DialogResult.OK Then
+            Dim Result As DialogResult = frmLicenceKey.ShowDialog
+            frmLicenceKey.Dispose()
+            If Result = DialogResult.OK Then
                 Me.Enabled = True
             Else
                 Me.Hide()
@@ -145,6 +147,7 @@ Public Class frmMain
                 Exit Sub
             End If
         End If
+        clsGlobal.PopulateCompanyInfo(Licence)
 
         Try
             Using TA As New dsObreNixTableAdapters.tVersionTableAdapter

@@ -552,6 +552,7 @@ Partial Class frmProject
         Me.Controls.Add(Me.barDockControlRight)
         Me.Controls.Add(Me.barDockControlBottom)
         Me.Controls.Add(Me.barDockControlTop)
+        Me.KeyPreview = True
         Me.Name = "frmProject"
         Me.Text = "Project"
         CType(Me.BarManager1, System.ComponentModel.ISupportInitialize).EndInit()

@@ -60,6 +60,7 @@ Public Class ConfigurationTests
                                                   c.cmbUpdateMode.SelectedIndex = UpdateMode.Weekly
                                                   c.cmbMotorRange.EditValue = 2
                                                   c.cmbUnitPreset.SelectedIndex = 1
+                                                  c.cmbVolumeUnit.EditValue = CShort(VolumeUnit.SI)
                                                   c.btnSave.PerformClick()
                                               End Sub)
                             Assert.Equal("Sélection", Main.btnSelection.Caption)
@@ -68,10 +69,12 @@ Public Class ConfigurationTests
 
                             Dim Settings = Global.ObreNix.My.MySettings.Default
                             Settings.Reload()
-                            Assert.Equal({Language.French, 3, 3, 1, 1, UpdateMode.Weekly, 2},
+                            Assert.Equal({Language.French, 0, 3, 1, 1, UpdateMode.Weekly, 2},
                                          {Settings.Language, Settings.VolumeUnit, Settings.PressureUnit, Settings.PowerUnit, Settings.TemperatureUnit, Settings.WU_UpdateMode, Settings.MotorGroup})
                             Assert.Equal("Ventilation SA", Settings.CompanyName)
                             Assert.False(Settings.ChartPrintout)
+                            ' Reopened with a mix of the presets, the distance keeps its stored unit.
+                            WithConfiguration(Sub(c) Assert.Equal("ft", c.lblConfigSoundDistanceUnit.Text))
                         End Sub)
                     Assert.Equal("Selection", Main.btnSelection.Caption)
                 End Sub)

@@ -179,9 +179,11 @@ Public Class ProjectTests
                     Assert.Equal(5, Prj.tlProject.Nodes(0).Nodes.Count)
                     Assert.DoesNotContain(Second, Fan.Accessories.Accessories.Select(Function(a) a.Description))
 
+                    ' The Delete key asks and removes as the button does.
                     Prj.tlProject.FocusedNode = Prj.tlProject.Nodes(0)
                     Gui.ClickInNextDialog("Yes")
-                    Prj.btnClearSelected.PerformClick()
+                    SelectionTests.PressKey(Prj.tlProject.Controls.OfType(Of DataGridView).First(), Keys.Delete)
+                    Gui.Pump()
                     Assert.Equal("CPL-450", CType(Prj.tlProject.Nodes.Cast(Of TreeListNode).Single().Tag, ObreNixFan).Description)
 
                     Gui.ClickInNextDialog("Yes")

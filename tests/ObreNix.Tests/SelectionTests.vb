@@ -44,7 +44,7 @@ Public Class SelectionTests
     ''' Queues a key message for the control (key down, or &amp;H101 key up), as the keyboard does: it
     ''' comes in when the program next handles its messages.
     ''' </summary>
-    Private Shared Sub PressKey(ByVal Target As Control, ByVal Key As Keys, Optional ByVal Message As Integer = &H100)
+    Friend Shared Sub PressKey(ByVal Target As Control, ByVal Key As Keys, Optional ByVal Message As Integer = &H100)
         Dim Msg = GetType(Control).Assembly.GetType("System.Windows.Forms.Msg")
         Dim Post = XplatUI.GetMethod("PostMessage", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static, Nothing, {GetType(IntPtr), Msg, GetType(IntPtr), GetType(IntPtr)}, Nothing)
         Post.Invoke(Nothing, {Target.Handle, [Enum].ToObject(Msg, Message), New IntPtr(Key), IntPtr.Zero})
