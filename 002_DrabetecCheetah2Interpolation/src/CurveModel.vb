@@ -152,10 +152,11 @@ Public Class PerformanceElements
         Get
             Dim ne As PerformanceElement
 
-            ' Only the first element at or above PitchAngle is checked. An element at the same
-            ' pitch with a different type gets a new element inserted in front of it.
+            ' Elements at the same pitch with another type are passed over, so an existing element
+            ' of this pitch and type is returned, and a new one is inserted after them, in front of
+            ' the first higher pitch.
             For i As Integer = 0 To c.Count - 1
-                If c(i).PitchAngle1 >= PitchAngle Then
+                If c(i).PitchAngle1 > PitchAngle Or (c(i).PitchAngle1 = PitchAngle And c(i).ElementType = ElementType) Then
                     If c(i).PitchAngle1 = PitchAngle And c(i).ElementType = ElementType Then
                         ne = c.Item(i)
                     Else

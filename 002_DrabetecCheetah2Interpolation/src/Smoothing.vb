@@ -4,9 +4,11 @@ Public Class Smoothing
 
     Public Shared Sub None(ByVal PerformanceVector As PerformanceVector)
         With PerformanceVector
-            ' XYZ gets a copy of TestXYZ. SmoothingMethod and Polynomial keep their previous
-            ' values.
+            ' XYZ gets a copy of TestXYZ. A smoothing method or polynomial stored by an earlier call
+            ' is cleared.
             .XYZ = .TestXYZ.Clone
+            .SmoothingMethod = SmoothingMethod.None
+            ReDim .Polynomial(0) 'Polynom löschen
         End With
     End Sub
 

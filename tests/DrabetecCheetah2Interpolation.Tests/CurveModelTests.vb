@@ -24,8 +24,12 @@ Public Class CurveModelTests
         Assert.Same(pe(1), same)
         Dim other = pe.ManagePitchAngle(20, CurveType.Interpolated)
         Assert.Equal(3, pe.Count)
-        Assert.Same(pe(1), other)
+        Assert.Same(pe(2), other)
         Assert.Equal(CurveType.Interpolated, other.ElementType)
+        ' Either type at that pitch is found again, whichever comes first.
+        Assert.Same(same, pe.ManagePitchAngle(20, CurveType.Test))
+        Assert.Same(other, pe.ManagePitchAngle(20, CurveType.Interpolated))
+        Assert.Equal(3, pe.Count)
     End Sub
 
     <Fact>
