@@ -96,6 +96,7 @@ Public Class clsLanguageEngine
         ' imported file.
         reader.XmlResolver = Nothing
         xmlDoc.Load(reader)
+        reader.Close()
 
         ' set up namespace manager for XPath
         Dim nsMgr As New XmlNamespaceManager(xmlDoc.NameTable)
@@ -181,21 +182,13 @@ Public Class clsLanguageEngine
             Case ".XLS", ".XLSX"
         End Select
 
-        ' Nothing is deleted unless at least one worksheet was read. After that, both lexicon
-        ' tables are cleared before any new rows are built, so the import replaces the whole
-        ' lexicon rather than merging.
+        ' Nothing is deleted unless at least one worksheet was read. Both lexicon tables are
+        ' cleared only once all new rows are built, so the import replaces the whole lexicon
+        ' rather than merging, and a sheet that fails to read leaves it as it was.
         If ds.Tables.Count > 0 Then
             Dim tabLanguages As New dsLanguages.tLexiconLanguageDataTable
             Using adp As New dsLanguagesTableAdapters.tLexiconLanguageTableAdapter
                 adp.Fill(tabLanguages)
-            End Using
-
-            Using adp As New dsLanguagesTableAdapters.tLexiconTableAdapter
-                adp.DeleteAll()
-            End Using
-
-            Using adp As New dsLanguagesTableAdapters.tLexiconLabelsTableAdapter
-                adp.DeleteAll()
             End Using
 
             Dim tab As New dsLanguages.tLexiconDataTable
@@ -233,6 +226,14 @@ Public Class clsLanguageEngine
 
                 WordKey += 1
             Next
+
+            Using adp As New dsLanguagesTableAdapters.tLexiconTableAdapter
+                adp.DeleteAll()
+            End Using
+
+            Using adp As New dsLanguagesTableAdapters.tLexiconLabelsTableAdapter
+                adp.DeleteAll()
+            End Using
 
             Using adp As New dsLanguagesTableAdapters.tLexiconTableAdapter
                 adp.Update(tab)

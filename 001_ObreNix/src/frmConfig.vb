@@ -410,10 +410,10 @@ Public Class frmConfig
             CheckUnits()
         End If
 
-        If txtSoundDistance.Text <> "" Then
+        If IsNumeric(txtSoundDistance.Text) Then
             ' This converts the entered distance from the previous unit (SoundDistance) to the
-            ' newly chosen one and rounds to 2 decimals, e.g. 3.2808 becomes 3.28. Empty text is
-            ' skipped; any other text must be numeric for CDbl.
+            ' newly chosen one and rounds to 2 decimals, e.g. 3.2808 becomes 3.28. Empty or
+            ' other non-numeric text is skipped.
             txtSoundDistance.Text = Math.Round(Drabetec.Cheetah2.Conversion.ChangeDistanceUnit(CDbl(txtSoundDistance.Text), SoundDistance, CType(cmbSoundDistance.SelectedIndex, DistanceUnit)), 2)
         End If
 

@@ -174,6 +174,8 @@ Public Class frmProject
 
                 End If
                 tlProject.DeleteSelectedNodes()
+                Saved = False
+                Me.Text = "* " & txtProjectName.Text
             End If
         Else
             XtraMessageBox.Show(clsLanguageEngine.Lang("Dialogs.NotSelectedItem", ""), "", Windows.Forms.MessageBoxButtons.OK, Windows.Forms.MessageBoxIcon.Error)
@@ -302,9 +304,9 @@ Public Class frmProject
 
         If dlgXMLOpen.ShowDialog() = Windows.Forms.DialogResult.OK Then
             Dim Reader As New CustomXmlSerializer
-            Project = New Project
             Try
-                Project = Reader.ReadXml(dlgXMLOpen.FileName, Project)
+                ' The current project is replaced only once the file has been read.
+                Project = Reader.ReadXml(dlgXMLOpen.FileName, New Project)
                 ' Old rows are cleared before the rebuild so the grid holds only the loaded fans.
                 ' AddFanToGrid also applies its defaults for quantity and reference to the loaded
                 ' objects.

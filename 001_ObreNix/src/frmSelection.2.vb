@@ -35,7 +35,7 @@ Partial Public Class frmSelection
         Thumb = fileName
         StreamImage = New MemoryStream
         Thumb.Save(StreamImage, System.Drawing.Imaging.ImageFormat.Bmp)
-        Return StreamImage.GetBuffer
+        Return StreamImage.ToArray
     End Function
 
 #End Region
@@ -112,12 +112,14 @@ Partial Public Class frmSelection
                 tempImage = Image.FromFile(String.Format("{0}/Images/Ranges/Small/" & FanRanges.Item(i).fFanGroupImage, System.AppDomain.CurrentDomain.BaseDirectory, FanRanges.Item(i).fFanGroup))
 
                 FanRanges.Item(i)("fImage") = GetImageData(tempImage)
+                tempImage.Dispose()
             Else
                 ' Ranges without an image file show missing.png. If that file is absent too,
                 ' Image.FromFile throws and loading stops.
                 Dim tempImage As Image
                 tempImage = Image.FromFile(System.AppDomain.CurrentDomain.BaseDirectory & "/Images/Ranges/Small/missing.png")
                 FanRanges.Item(i)("fImage") = GetImageData(tempImage)
+                tempImage.Dispose()
             End If
         Next
 

@@ -92,7 +92,7 @@ Partial Public Class frmSelection
             End If
 
             If txtCustomBladeAngle.Enabled And txtCustomBladeAngle.Text <> "" Then
-                If myInfo.SelectionType = Constants.SelectionType.TranslationSpeed Then
+                If myInfo.SelectionType = Constants.SelectionType.TranslationSpeedPitchAngle Then
                     myInfo.SelectionType = Constants.SelectionType.TranslationSpeedSpecifiedPitchAngle
                 End If
                 .PitchSpecified = CInt(txtCustomBladeAngle.Text)

@@ -92,9 +92,11 @@ Public Class frmTechnical
 
 
                     If cmbDischarge.Properties.Items.Count > 0 Then
-                        ' Setting the index raises cmbDischarge_SelectedIndexChanged. That writes
+                        ' The fan's saved discharge is chosen, the first one when it has none of
+                        ' this list. A change raises cmbDischarge_SelectedIndexChanged. That writes
                         ' myFan.Discharge and reloads the drawing.
-                        cmbDischarge.SelectedIndex = 0
+                        cmbDischarge.EditValue = myFan.Discharge
+                        If cmbDischarge.SelectedIndex < 0 Then cmbDischarge.SelectedIndex = 0
 
                     End If
                 End Using
@@ -162,8 +164,10 @@ Public Class frmTechnical
                 ' The drawing is replaced only when a row exists and its file is on disk.
                 ' Otherwise the previous image stays on screen.
                 If drawingTable.Rows.Count > 0 AndAlso System.IO.File.Exists(System.AppDomain.CurrentDomain.BaseDirectory & "/Drawings/" & drawingTable(0).fDrawing) Then
+                    Dim Previous As System.Drawing.Imaging.Metafile = imgDrawing
                     imgDrawing = New System.Drawing.Imaging.Metafile(System.AppDomain.CurrentDomain.BaseDirectory & "/Drawings/" & drawingTable(0).fDrawing)
                     imgDrawing2.Image = imgDrawing
+                    If Not Previous Is Nothing Then Previous.Dispose()
                 End If
             End Using
         End Using

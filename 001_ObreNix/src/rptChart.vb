@@ -198,6 +198,7 @@ Public Class rptChart
             ' Charting - Export to an image (libgdiplus records nothing into a metafile)
             imgChart.Image = .MasterPane.GetImage(1800, 1800, 96)
         End With
+        objCharting.Dispose()
 
 
     End Sub

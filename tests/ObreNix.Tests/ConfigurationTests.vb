@@ -128,6 +128,10 @@ Public Class ConfigurationTests
                                                   Assert.Equal("9.84", c.txtSoundDistance.Text)
                                                   c.cmbSoundDistance.SelectedIndex = 0
                                                   Assert.Equal("3", c.txtSoundDistance.Text)
+                                                  ' Text that is no number is left as it is.
+                                                  c.txtSoundDistance.Text = "three"
+                                                  c.cmbSoundDistance.SelectedIndex = 1
+                                                  Assert.Equal("three", c.txtSoundDistance.Text)
                                               End Sub)
                         End Sub)
                 End Sub)

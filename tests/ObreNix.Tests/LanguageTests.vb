@@ -69,6 +69,14 @@ Public Class LanguageTests
                                 Assert.Equal(Before.Select("fDesktopLabel = '" & Label & "'").Select(Function(r) r("fWord")),
                                              After.Select("fDesktopLabel = '" & Label & "'").Select(Function(r) r("fWord")))
                             Next
+
+                            ' A sheet whose language column names no language fails and leaves the lexicon whole.
+                            Dim Wrong = IO.Path.ChangeExtension(Sheet, ".wrong.xml")
+                            IO.File.WriteAllText(Wrong, New System.Text.RegularExpressions.Regex(">French<").Replace(Text, ">Francais<", 1))
+                            AnswerFileDialog(Wrong, "Open")
+                            Assert.ThrowsAny(Of Exception)(Sub() Main.btnImportLanguage.PerformClick())
+                            Assert.Equal(After.Count, Words().Count)
+                            IO.File.Delete(Wrong)
                             IO.File.Delete(Sheet)
                         End Sub)
                 End Sub)

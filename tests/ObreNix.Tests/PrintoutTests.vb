@@ -47,6 +47,14 @@ Public Class PrintoutTests
                     ' Summary, technical summary, then per fan technical, chart and drawing (the
                     ' fan from the selection has no discharge chosen, so no drawing).
                     Assert.Equal("PL" & "PPL" & "PP", Report(1))
+
+                    ' In the technical summary Lp(A) is the pressure at the spectrum's distance, below Lw(A).
+                    Dim Fan As ObreNixFan = Prj.tlProject.Nodes(0).Tag
+                    Dim Summary As New rptTechnicalSummary(New Drabetec.Cheetah2.ObreNix.Project With {.Fans = New List(Of Drabetec.Cheetah2.Fan) From {Fan}})
+                    Summary.PopulateFans()
+                    Dim Cells = Summary.Bands("Detail").Controls.OfType(Of DevExpress.XtraReports.UI.XRTable).Last().Rows(0).Cells
+                    Dim Distance = Drabetec.Cheetah2.Conversion.ChangeDistanceUnit(Fan.InletSpectrum.Distance, Fan.InletSpectrum.DistanceUnit, Drabetec.Cheetah2.Constants.DistanceUnit.Metre)
+                    Assert.InRange(CDbl(Cells(12).Text) - CDbl(Cells(13).Text), 20 * Math.Log10(Distance) + 10, 20 * Math.Log10(Distance) + 12)
                     ProjectSteps.NewProject()
                 End Sub)
     End Sub

@@ -228,9 +228,16 @@ Public Class ProjectTests
                     Assert.True(IO.File.Exists(FileName))
                     Assert.True(Prj.IsDisposed)
 
+                    ' A row deleted after a save is a change to save too.
                     Prj = AddFan("2", "500", "CBR-500")
+                    AddFan("2", "500", "CPL-450")
+                    AnswerFileDialog(TempFile("ProjectDeleted.epp"), "Save")
+                    Prj.btnSave.PerformClick()
+                    Gui.ClickInNextDialog("Yes")
+                    Prj.btnClearSelected.PerformClick()
                     Gui.ClickInNextDialog("No")
                     Prj.Close()
+                    Assert.Contains(clsLanguageEngine.Lang("Dialogs.CloseProject", ""), Gui.Answered.Last())
                     Assert.True(Prj.IsDisposed)
                 End Sub)
     End Sub
@@ -252,6 +259,17 @@ Public Class ProjectTests
                     Prj.btnOpen.PerformClick()
                     Assert.Contains(clsLanguageEngine.Lang("Dialogs.ProjectFileError", ""), Gui.Answered.Last())
                     Assert.Equal(0, Prj.tlProject.Nodes.Count)
+
+                    ' Such a file opened over a project leaves its fans to be saved.
+                    AddFan("2", "500", "CBR-500")
+                    Gui.ClickInNextDialog("Yes")
+                    AnswerFileDialog(FileName, "Open")
+                    Gui.ClickInNextDialog("OK")
+                    Prj.btnOpen.PerformClick()
+                    Dim Kept = TempFile("KeptProject.epp")
+                    AnswerFileDialog(Kept, "Save")
+                    Prj.btnSave.PerformClick()
+                    Assert.True(IO.File.Exists(Kept))
                     Prj.Close()
                 End Sub)
     End Sub

@@ -110,7 +110,18 @@ Public Class TechnicalTests
                     Assert.Equal(Drabetec.Cheetah2.Constants.TemperatureUnit.Fahrenheit, Fan.MaximumTemperatureFluidUnit)
                     Assert.Equal(Drabetec.Cheetah2.Constants.TemperatureUnit.Fahrenheit, Fan.DesignTemperatureUnit)
                     Assert.Equal(3, Fan.Discharge)
+
+                    ' Opened again from the project, the sheet keeps the discharge chosen.
+                    ProjectSteps.NewProject()
+                    Tech.btnAddtoProject.PerformClick()
                     Tech.Close()
+                    Dim Prj = Global.ObreNix.My.MyProject.Forms.frmProject
+                    Prj.btnViewTechnical.PerformClick()
+                    Dim Again = Gui.MainWindow().MdiChildren.OfType(Of frmTechnical).Single(Function(t) t.myFan Is Prj.tlProject.Nodes(0).Tag)
+                    Assert.Equal(3, Again.myFan.Discharge)
+                    Assert.Equal("LG 180", Again.cmbDischarge.Text)
+                    Again.Close()
+                    ProjectSteps.NewProject()
                 End Sub)
     End Sub
 
