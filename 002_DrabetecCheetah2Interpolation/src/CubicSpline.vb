@@ -13,7 +13,7 @@ Public Class CubicSpline
         Dim noOfPoints As Integer = xAxis.Length
         ReDim x(noOfPoints), y(noOfPoints), h(noOfPoints)
         ReDim S(noOfPoints), B(noOfPoints), D(noOfPoints), A(noOfPoints), C(noOfPoints)
-        Dim i, j, k, l, m, o, p As Integer
+        Dim i, j, k As Integer
 
         'Init arrays start at 1
         n = noOfPoints
@@ -101,23 +101,23 @@ Public Class CubicSpline
     Public Overloads Sub getValues(ByVal NoOfPoints As Integer, ByRef xAxis() As Double, ByRef yAxis() As Double)
         ReDim xAxis(NoOfPoints - 1), yAxis(NoOfPoints - 1)
 
-        Dim minY As Double = Double.MaxValue, maxY As Double = Double.MinValue, interval As Double
+        Dim minX As Double = Double.MaxValue, maxX As Double = Double.MinValue, interval As Double
         Dim i As Integer, j As Integer
 
-        ' minY and maxY hold the x range here. Index 0 is skipped because of the 1-based arrays.
+        ' Index 0 is skipped because of the 1-based arrays.
         For i = 1 To x.Length - 1
-            If x(i) < minY Then minY = x(i)
-            If x(i) > maxY Then maxY = x(i)
+            If x(i) < minX Then minX = x(i)
+            If x(i) > maxX Then maxX = x(i)
         Next i
 
         ' NoOfPoints must be at least 2, or this divides by zero.
-        interval = (maxY - minY) / (NoOfPoints - 1)
+        interval = (maxX - minX) / (NoOfPoints - 1)
 
         i = 0
         ' The points are written from the largest x down to the smallest.
         For j = (NoOfPoints - 1) To 0 Step -1
-            xAxis(i) = minY + interval * j
-            yAxis(i) = getValue(minY + interval * j)
+            xAxis(i) = minX + interval * j
+            yAxis(i) = getValue(minX + interval * j)
             i += 1
         Next j
     End Sub
