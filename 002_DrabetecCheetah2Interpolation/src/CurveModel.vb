@@ -66,11 +66,11 @@ Public Class PerformanceElements
     ''' </summary>
     Public Overloads ReadOnly Property MinPitch() As Integer
         Get
-            Dim i As Integer, lt As Integer = Integer.MaxValue
+            Dim i As Integer, Lowest As Integer = Integer.MaxValue
             For i = 0 To c.Count - 1
-                If c(i).PitchAngle1 < lt Then lt = c(i).PitchAngle1
+                If c(i).PitchAngle1 < Lowest Then Lowest = c(i).PitchAngle1
             Next
-            Return lt
+            Return Lowest
         End Get
     End Property
 
@@ -80,11 +80,11 @@ Public Class PerformanceElements
     ''' </summary>
     Public Overloads ReadOnly Property MaxPitch() As Integer
         Get
-            Dim i As Integer, lt As Integer = Integer.MinValue
+            Dim i As Integer, Highest As Integer = Integer.MinValue
             For i = 0 To c.Count - 1
-                If c(i).PitchAngle1 > lt Then lt = c(i).PitchAngle1
+                If c(i).PitchAngle1 > Highest Then Highest = c(i).PitchAngle1
             Next
-            Return lt
+            Return Highest
         End Get
     End Property
 
@@ -107,19 +107,19 @@ Public Class PerformanceElements
     ''' </summary>
     Public Overridable Overloads ReadOnly Property GetPerformanceElements(ByVal ParamArray ElementType() As Constants.CurveType) As PerformanceElements
         Get
-            Dim x As New PerformanceElements, i As Integer, j As Integer, y As Boolean
+            Dim Result As New PerformanceElements, i As Integer, j As Integer, Matches As Boolean
 
             For i = 0 To c.Count - 1
-                y = False
+                Matches = False
                 For j = 0 To ElementType.Length - 1
                     If c(i).ElementType = ElementType(j) Then
-                        y = True
+                        Matches = True
                         Exit For
                     End If
                 Next
-                If y Then x.c.Add(c(i))
+                If Matches Then Result.c.Add(c(i))
             Next
-            Return x
+            Return Result
         End Get
     End Property
 

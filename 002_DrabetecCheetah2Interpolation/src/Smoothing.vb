@@ -30,14 +30,14 @@ Public Class Smoothing
                 End If
             End If
 
-            Dim Schrittweise As Double    'Errechnete Schrittweite
+            Dim StepWidth As Double    'Errechnete Schrittweite
             ' Resolution must be at least 2, because a value of 1 divides by zero. Example: X from
             ' 10 to 210 with Resolution 5 gives a step of 50.
-            Schrittweise = (Biggest.X - Smallest.X) / (Resolution - 1)
+            StepWidth = (Biggest.X - Smallest.X) / (Resolution - 1)
 
             ReDim .XYZ(0 To (Resolution - 1))
             For i As Integer = 0 To (Resolution - 1)
-                .XYZ(i) = Interpolation.InterpolateVectorY(XYZSort, (Schrittweise * i) + Smallest.X) 'Durch Interpolieren und der berechneten Schrittweite die XYZ-Werte errechnen.
+                .XYZ(i) = Interpolation.InterpolateVectorY(XYZSort, (StepWidth * i) + Smallest.X) 'Durch Interpolieren und der berechneten Schrittweite die XYZ-Werte errechnen.
             Next
 
             .SmoothingMethod = SmoothingMethod.Linear 'Glättungsmethode speichern
@@ -60,8 +60,8 @@ Public Class Smoothing
                 End If
             End If
 
-            Dim Schrittweise As Double    'Errechnete Schrittweite
-            Schrittweise = (Biggest.X - Smallest.X) / (Resolution - 1)
+            Dim StepWidth As Double    'Errechnete Schrittweite
+            StepWidth = (Biggest.X - Smallest.X) / (Resolution - 1)
 
             Dim Regression As New Polynomial  'Neues Polynom erzeugen
             Regression.Degree = Degree
@@ -72,7 +72,7 @@ Public Class Smoothing
             'Polynomiale Werte errechnen (Vektorkurve erzeugen)
             ReDim .XYZ(0 To (Resolution - 1))
             For i As Integer = 0 To (Resolution - 1)
-                .XYZ(i).X = (Schrittweise * i) + Smallest.X
+                .XYZ(i).X = (StepWidth * i) + Smallest.X
                 .XYZ(i).Y = Regression.RegVal(.XYZ(i).X)
             Next
 
@@ -100,8 +100,6 @@ Public Class Smoothing
                 End If
             End If
 
-            Dim Schrittweise As Double    'Errechnete Schrittweite
-            Schrittweise = (Biggest.X - Smallest.X) / (Resolution - 1)
             Dim Bez As New Bezier
             ReDim Bez.XPoints(0 To (XYZSort.Length - 1))
             ReDim Bez.YPoints(0 To (XYZSort.Length - 1))
@@ -138,11 +136,10 @@ Public Class Smoothing
                 End If
             End If
 
-            Dim Schrittweise As Double    'Errechnete Schrittweite
-            Schrittweise = (Biggest.X - Smallest.X) / (Resolution - 1)
+            Dim StepWidth As Double    'Errechnete Schrittweite
+            StepWidth = (Biggest.X - Smallest.X) / (Resolution - 1)
             Dim XArr(XYZSort.Length - 1), YArr(XYZSort.Length - 1) As Double
-            ' TestXYZ.Length equals XYZSort.Length, because XYZSort is a clone of TestXYZ.
-            For i As Integer = 0 To .TestXYZ.Length - 1
+            For i As Integer = 0 To XYZSort.Length - 1
                 XArr(i) = XYZSort(i).X
                 YArr(i) = XYZSort(i).Y
             Next
@@ -150,7 +147,7 @@ Public Class Smoothing
 
             ReDim .XYZ(0 To (Resolution - 1))
             For i As Integer = 0 To (Resolution - 1)
-                .XYZ(i).X = (Schrittweise * i) + Smallest.X
+                .XYZ(i).X = (StepWidth * i) + Smallest.X
                 .XYZ(i).Y = Sp.getValue(.XYZ(i).X)
             Next
 
