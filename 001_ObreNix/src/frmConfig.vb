@@ -94,8 +94,8 @@ Public Class frmConfig
         ResetPermissions()
 
         Dim LangTable As New dsLanguages.tLexiconLanguageDataTable
-        Dim CountryImageStorage As DevExpress.Utils.ImageCollection
         Dim CountryLargeImageStorage As DevExpress.Utils.ImageCollection
+        Dim CountrySmallImageStorage As DevExpress.Utils.ImageCollection
 
         'Fill units
         Using VolumeUnitTableAdapter As New dsUnitsTableAdapters.tVolumeUnitsTableAdapter
@@ -115,9 +115,9 @@ Public Class frmConfig
             tLexiconLanguageTableAdapter.Fill(LangTable)
         End Using
 
-        'Motor Ratio Table
-        Using motorRatioTableAdapter As New dsMotorsTableAdapters.tMotorGroupsTableAdapter
-            motorRatioTableAdapter.Fill(MotorStringTable)
+        'Motor Groups Table
+        Using MotorGroupsTableAdapter As New dsMotorsTableAdapters.tMotorGroupsTableAdapter
+            MotorGroupsTableAdapter.Fill(MotorGroups)
         End Using
 
         'Configure unit combos
@@ -188,7 +188,7 @@ Public Class frmConfig
         cmbMotorRange.Properties.DataSource = Nothing
         With cmbMotorRange.Properties
             .Columns.Clear()
-            .DataSource = MotorStringTable
+            .DataSource = MotorGroups
             .DisplayMember = "fLanguageString"
             .ValueMember = "fMotorGroup"
 
@@ -206,15 +206,15 @@ Public Class frmConfig
         End With
 
         'Country Flag Image Lists
-        CountryImageStorage = New DevExpress.Utils.ImageCollection
         CountryLargeImageStorage = New DevExpress.Utils.ImageCollection
+        CountrySmallImageStorage = New DevExpress.Utils.ImageCollection
 
-        CountryImageStorage.ImageSize = New Size(48, 48)
-        CountryLargeImageStorage.ImageSize = New Size(16, 16)
+        CountryLargeImageStorage.ImageSize = New Size(48, 48)
+        CountrySmallImageStorage.ImageSize = New Size(16, 16)
 
         'Country List
-        cmbCountryImages.Properties.LargeImages = CountryImageStorage
-        cmbCountryImages.Properties.SmallImages = CountryLargeImageStorage
+        cmbCountryImages.Properties.LargeImages = CountryLargeImageStorage
+        cmbCountryImages.Properties.SmallImages = CountrySmallImageStorage
 
         'Build country lists
         For iCount = 0 To LangTable.Count - 1
@@ -222,11 +222,11 @@ Public Class frmConfig
             ' Every language row adds exactly one image to each collection, falling back to
             ' noimage.png. This keeps image index iCount in line with the item added below.
             If System.IO.File.Exists(My.Application.Info.DirectoryPath & "/Images/Flags/" & LangTable(iCount).fFlag) Then
-                CountryImageStorage.AddImage(Image.FromFile(My.Application.Info.DirectoryPath & "/Images/Flags/" & LangTable(iCount).fFlag))
                 CountryLargeImageStorage.AddImage(Image.FromFile(My.Application.Info.DirectoryPath & "/Images/Flags/" & LangTable(iCount).fFlag))
+                CountrySmallImageStorage.AddImage(Image.FromFile(My.Application.Info.DirectoryPath & "/Images/Flags/" & LangTable(iCount).fFlag))
             Else
-                CountryImageStorage.AddImage(Image.FromFile(My.Application.Info.DirectoryPath & "/Images/Flags/noimage.png"))
                 CountryLargeImageStorage.AddImage(Image.FromFile(My.Application.Info.DirectoryPath & "/Images/Flags/noimage.png"))
+                CountrySmallImageStorage.AddImage(Image.FromFile(My.Application.Info.DirectoryPath & "/Images/Flags/noimage.png"))
             End If
 
             cmbCountryImages.Properties.Items.Add(New ImageComboBoxItem(LangTable(iCount).fLanguage, LangTable(iCount).fLanguageKey, iCount))
@@ -276,7 +276,7 @@ Public Class frmConfig
 
             ' The baseline is taken after both the combo and the text are loaded. The stored
             ' distance is already in the stored unit and must not be converted.
-            SoundDistance = cmbSoundDistance.SelectedIndex
+            CurrentSoundDistanceUnit = cmbSoundDistance.SelectedIndex
 
             chkPrintTechnical.Checked = .TechnicalPrintout
             chkPrintChart.Checked = .ChartPrintout
@@ -386,12 +386,12 @@ Public Class frmConfig
     Private VolumeUnits As New dsUnits.tVolumeUnitsDataTable
     Private PowerUnits As New dsUnits.tPowerUnitsDataTable
     Private PressureUnits As New dsUnits.tPressureUnitsDataTable
-    Private MotorStringTable As New dsMotors.tMotorGroupsDataTable
+    Private MotorGroups As New dsMotors.tMotorGroupsDataTable
     ''' <summary>
     ''' This holds the unit txtSoundDistance is currently expressed in, used as the source of the
     ''' next conversion.
     ''' </summary>
-    Private SoundDistance As DistanceUnit
+    Private CurrentSoundDistanceUnit As DistanceUnit
 
     ''' <summary>
     ''' One handler serves all unit combos except sound distance, whose own handler also converts
@@ -411,14 +411,14 @@ Public Class frmConfig
         End If
 
         If IsNumeric(txtSoundDistance.Text) Then
-            ' This converts the entered distance from the previous unit (SoundDistance) to the
-            ' newly chosen one and rounds to 2 decimals, e.g. 3.2808 becomes 3.28. Empty or
+            ' This converts the entered distance from the previous unit (CurrentSoundDistanceUnit) to
+            ' the newly chosen one and rounds to 2 decimals, e.g. 3.2808 becomes 3.28. Empty or
             ' other non-numeric text is skipped.
-            txtSoundDistance.Text = Math.Round(Drabetec.Cheetah2.Conversion.ChangeDistanceUnit(CDbl(txtSoundDistance.Text), SoundDistance, CType(cmbSoundDistance.SelectedIndex, DistanceUnit)), 2)
+            txtSoundDistance.Text = Math.Round(Drabetec.Cheetah2.Conversion.ChangeDistanceUnit(CDbl(txtSoundDistance.Text), CurrentSoundDistanceUnit, CType(cmbSoundDistance.SelectedIndex, DistanceUnit)), 2)
         End If
 
         ' This must run after the conversion, so the next change converts from the unit now shown.
-        SoundDistance = cmbSoundDistance.SelectedIndex
+        CurrentSoundDistanceUnit = cmbSoundDistance.SelectedIndex
         lblConfigSoundDistanceUnit.Text = cmbSoundDistance.Text
 
     End Sub

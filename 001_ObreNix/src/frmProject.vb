@@ -214,9 +214,9 @@ Public Class frmProject
             dlgXMLSave.FileName = ""
             dlgXMLSave.OverwritePrompt = True
             If dlgXMLSave.ShowDialog() = Windows.Forms.DialogResult.OK Then
-                Dim Reader As New CustomXmlSerializer
+                Dim Serializer As New CustomXmlSerializer
 
-                Reader.WriteFile(Project, dlgXMLSave.FileName, True)
+                Serializer.WriteFile(Project, dlgXMLSave.FileName, True)
                 ' Saved only becomes True when the dialog is confirmed. A cancelled dialog leaves
                 ' it False, and closing is then stopped.
                 Saved = True
@@ -303,10 +303,10 @@ Public Class frmProject
         dlgXMLOpen.FileName = ""
 
         If dlgXMLOpen.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            Dim Reader As New CustomXmlSerializer
+            Dim Serializer As New CustomXmlSerializer
             Try
                 ' The current project is replaced only once the file has been read.
-                Project = Reader.ReadXml(dlgXMLOpen.FileName, New Project)
+                Project = Serializer.ReadXml(dlgXMLOpen.FileName, New Project)
                 ' Old rows are cleared before the rebuild so the grid holds only the loaded fans.
                 ' AddFanToGrid also applies its defaults for quantity and reference to the loaded
                 ' objects.
@@ -397,9 +397,9 @@ Public Class frmProject
                     Fan = Project.Fans(i)
 
                     If frmPrintOptions.chkPrintTechnical.Checked Then
-                        Dim myFan As New rptTechnical(Fan)
-                        myFan.CreateDocument()
-                        Document.Pages.AddRange(myFan.Pages)
+                        Dim myTechnical As New rptTechnical(Fan)
+                        myTechnical.CreateDocument()
+                        Document.Pages.AddRange(myTechnical.Pages)
                     End If
                     If frmPrintOptions.chkPrintChart.Checked Then
                         Dim myChart As New rptChart(Fan)

@@ -17,7 +17,7 @@ Partial Public Class frmSelection
 #Region "Nested Classes"
 #End Region
 
-#Region "Get Sellected Rows"
+#Region "Get Selected Rows"
     Friend ReadOnly Property Selection() As GridCheckMarksSelection
         Get
             Return m_selection
@@ -28,13 +28,11 @@ Partial Public Class frmSelection
     ''' <summary>
     ''' Saves the image as BMP into a memory stream and returns its bytes for the fImage column.
     ''' </summary>
-    Private Function GetImageData(ByVal fileName As Image) As Byte()
-        Dim Thumb As Image
+    Private Function GetImageData(ByVal SourceImage As Image) As Byte()
         Dim StreamImage As MemoryStream
 
-        Thumb = fileName
         StreamImage = New MemoryStream
-        Thumb.Save(StreamImage, System.Drawing.Imaging.ImageFormat.Bmp)
+        SourceImage.Save(StreamImage, System.Drawing.Imaging.ImageFormat.Bmp)
         Return StreamImage.ToArray
     End Function
 

@@ -110,9 +110,9 @@ Public Class frmTechnical
                 myFan.SelectionInformation.DriveType = Constants.DriveType.Motor_Centrifugal
             End If
 
-            Using myTable As New dsUnitsTableAdapters.tDriveTypeTableAdapter
+            Using driveTypeTa As New dsUnitsTableAdapters.tDriveTypeTableAdapter
                 Using driveTypeTable As New dsUnits.tDriveTypeDataTable()
-                    myTable.FillByFanID(driveTypeTable, myFan.FanId, myFan.FanId)
+                    driveTypeTa.FillByFanID(driveTypeTable, myFan.FanId, myFan.FanId)
                     ' The stored drive type names are language keys. They are replaced in place
                     ' with the translated text before binding.
                     For i As Integer = 0 To driveTypeTable.Count - 1
@@ -158,9 +158,9 @@ Public Class frmTechnical
     End Sub
 
     Private Sub ProcessDrawing()
-        Using myTable As New dsObreNixTableAdapters.tDrawingsTableAdapter
+        Using drawingTa As New dsObreNixTableAdapters.tDrawingsTableAdapter
             Using drawingTable As New dsObreNix.tDrawingsDataTable()
-                myTable.FillByFanID(drawingTable, myFan.FanId, IIf(myFan.SelectionInformation.DriveType = Constants.DriveType.Undefined, 1, 5), cmbDischarge.Value)
+                drawingTa.FillByFanID(drawingTable, myFan.FanId, IIf(myFan.SelectionInformation.DriveType = Constants.DriveType.Undefined, 1, 5), cmbDischarge.Value)
                 ' The drawing is replaced only when a row exists and its file is on disk.
                 ' Otherwise the previous image stays on screen.
                 If drawingTable.Rows.Count > 0 AndAlso System.IO.File.Exists(System.AppDomain.CurrentDomain.BaseDirectory & "/Drawings/" & drawingTable(0).fDrawing) Then

@@ -207,7 +207,7 @@ Public Class rptChart
     ''' Runs on each print, so captions, values and the chart reflect the fan's selection at that
     ''' moment.
     ''' </summary>
-    Private Sub rptTechnical_BeforePrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles Me.BeforePrint
+    Private Sub rptChart_BeforePrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles Me.BeforePrint
 
         ' Print Report Header
         lblReportName.Text = clsLanguageEngine.Lang("Printouts.prtChartDatasheet", "")

@@ -15,8 +15,8 @@ Public Class rptCommonLandscape
         ' If the version lookup throws, the error is ignored and the footer still prints, with an
         ' empty database version.
         Try
-            Using myTable As New Drabetec.Cheetah2.ObreNix.dsObreNixTableAdapters.tVersionTableAdapter
-                strDatabaseVersion = myTable.GetDatabaseVersion
+            Using dbVersion As New Drabetec.Cheetah2.ObreNix.dsObreNixTableAdapters.tVersionTableAdapter
+                strDatabaseVersion = dbVersion.GetDatabaseVersion
             End Using
         Catch ex As Exception
         End Try

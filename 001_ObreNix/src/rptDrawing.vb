@@ -17,7 +17,7 @@ Public Class rptDrawing
     ''' <summary>
     ''' Titles and disclaimer are translated at print time.
     ''' </summary>
-    Private Sub rptTechnical_BeforePrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles MyBase.BeforePrint
+    Private Sub rptDrawing_BeforePrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles MyBase.BeforePrint
         Me.lblReportName.Text = clsLanguageEngine.Lang("Printouts.prtDrawingAndDimensionDatasheet", "")
 
         Me.lblFanModel.Text = Me.myFan.Description

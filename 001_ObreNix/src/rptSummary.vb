@@ -6,21 +6,21 @@ Public Class rptSummary
     ''' Read only in BeforePrint, so a project passed as Nothing fails when the report prints, not
     ''' when it is built.
     ''' </summary>
-    Private myFans As Project
+    Private myProject As Project
 
     Sub New(ByVal Project As Project)
         ' This call is required by the Windows Form Designer.
         InitializeComponent()
         ' Add any initialization after the InitializeComponent() call.
 
-        myFans = Project
+        myProject = Project
 
         Dim version As String = ""
         ' If the database version cannot be read, the error is ignored and the footer prints with
         ' the database version left blank.
         Try
-            Using tblVer As New dsObreNixTableAdapters.tVersionTableAdapter
-                version = tblVer.GetDatabaseVersion
+            Using dbVersion As New dsObreNixTableAdapters.tVersionTableAdapter
+                version = dbVersion.GetDatabaseVersion
             End Using
         Catch ex As Exception
 
@@ -41,7 +41,7 @@ Public Class rptSummary
         Dim Enquire As Boolean = False
 
         ' With no fans in the project, only the header grid and the total are printed.
-        For Each Fan As ObreNixFan In myFans.Fans
+        For Each Fan As ObreNixFan In myProject.Fans
             Dim tblFan As New DevExpress.XtraReports.UI.XRTable
             tblFan.BeginInit()
 
@@ -132,14 +132,14 @@ Public Class rptSummary
     Private Sub rptSummary_BeforePrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles Me.BeforePrint
 
         lblSummary.Text = clsLanguageEngine.Lang("Printouts.prtSummaryDatasheet", "")
-        celProjectName.Text = myFans.Name
-        celProjectQuote.Text = myFans.QuoteNumber
-        celDate.Text = myFans.ProjectDate
-        celNotes.Text = clsGlobal.ConvertLineBreaks(myFans.Notes)
-        celContact.Text = myFans.Contact
-        celCompany.Text = myFans.Company
-        celAddress.Text = myFans.Address
-        celTelephone.Text = myFans.Telephone
+        celProjectName.Text = myProject.Name
+        celProjectQuote.Text = myProject.QuoteNumber
+        celDate.Text = myProject.ProjectDate
+        celNotes.Text = clsGlobal.ConvertLineBreaks(myProject.Notes)
+        celContact.Text = myProject.Contact
+        celCompany.Text = myProject.Company
+        celAddress.Text = myProject.Address
+        celTelephone.Text = myProject.Telephone
 
         'Replace fixed text with language specific values
         UpdateLanguages()

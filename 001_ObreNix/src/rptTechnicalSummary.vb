@@ -29,7 +29,7 @@ Public Class rptTechnicalSummary
     ''' Runs when printing starts, so headings follow the language and unit settings current at that
     ''' moment.
     ''' </summary>
-    Private Sub rptTechnical_BeforePrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles MyBase.BeforePrint
+    Private Sub rptTechnicalSummary_BeforePrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles MyBase.BeforePrint
 
         'Update Languages
         lblReportName.Text = clsLanguageEngine.Lang("Printouts.prtTechnicalSummaryDatasheet", "")
@@ -183,7 +183,7 @@ Public Class rptTechnicalSummary
             x += cell.Width
             row.Cells.Add(cell)
 
-            'Static Efficienct
+            'Static Efficiency
             cell = New DevExpress.XtraReports.UI.XRTableCell
             cell.Text = Math.Round(Fan.SelectionStaticEfficiency, 1)
             cell.Size = New Size(cellGridStaticEff.SizeF.Width, 10)
