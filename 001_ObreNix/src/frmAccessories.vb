@@ -63,12 +63,12 @@ Public Class frmAccessories
         ' Save replaces the fan's whole accessory list with the ticked items, so unticked ones are
         ' dropped; Cancel leaves the list untouched.
         p_selectedFan.Accessories.Accessories.Clear()
-        Dim CurrentAcc As New Accessory
+        Dim CurrentAcc As Accessory
         For Each CurrentItem As DevExpress.XtraEditors.Controls.CheckedListBoxItem In chkAncillaries.CheckedItems
             CurrentAcc = New Accessory
             ' Each item's Value is the data row added in Load; any other value type would break
             ' this cast.
-            With CType(CType(CurrentItem, ListBoxItem).Value, dsAccessories.tAccessoriesRow)
+            With CType(CurrentItem.Value, dsAccessories.tAccessoriesRow)
                 CurrentAcc.Tag = .fAccessoryId
             End With
             ' Description is the item's displayed text, as translated when the list was filled.

@@ -184,9 +184,7 @@ Partial Public Class frmSelection
         End Using
 
 
-        Dim veditor As DevExpress.XtraEditors.LookUpEdit
-        veditor = cmbVolumeUnit
-        With veditor.Properties
+        With cmbVolumeUnit.Properties
             .DataSource = Nothing
             .Columns.Clear()
             .DataSource = dtVolumeUnits
@@ -207,9 +205,7 @@ Partial Public Class frmSelection
             .PopupFormMinSize = New System.Drawing.Size(50, 30)
         End With
 
-        Dim peditor As DevExpress.XtraEditors.LookUpEdit
-        peditor = cmbPressureUnit
-        With peditor.Properties
+        With cmbPressureUnit.Properties
             .DataSource = Nothing
             .Columns.Clear()
             .DataSource = dtPressureUnits
@@ -385,22 +381,19 @@ Partial Public Class frmSelection
 
     Private Sub txtTemp_EditValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtTemperature.EditValueChanged
         Dim tempTemperature As Double
-        Dim nd As Double
 
         'Make sure the value in the textbox is a double
         If Not Double.TryParse(txtTemperature.EditValue, tempTemperature) Then
             ' Text that is not a number is replaced by 20 °C in the selected unit, e.g. 68 when
             ' index 1 is selected. Writing EditValue raises this handler again, and that time the
             ' value parses.
-            nd = Conversion.ChangeTemperatureUnit(20, Constants.TemperatureUnit.Celsius, CType(Me.cmbTemperatureUnit.SelectedIndex, Constants.TemperatureUnit))
-            txtTemperature.EditValue = nd
+            txtTemperature.EditValue = Conversion.ChangeTemperatureUnit(20, Constants.TemperatureUnit.Celsius, CType(Me.cmbTemperatureUnit.SelectedIndex, Constants.TemperatureUnit))
 
         Else
             ' The limit is checked in Celsius whatever unit is selected. Above 80 °C, 80 °C in the
             ' selected unit is written into the box, e.g. 176 when index 1 is selected.
             If Conversion.ChangeTemperatureUnit(tempTemperature, CType(Me.cmbTemperatureUnit.SelectedIndex, Constants.TemperatureUnit), Constants.TemperatureUnit.Celsius) > 80 Then
-                nd = Conversion.ChangeTemperatureUnit(80, Constants.TemperatureUnit.Celsius, CType(Me.cmbTemperatureUnit.SelectedIndex, Constants.TemperatureUnit))
-                txtTemperature.EditValue = nd
+                txtTemperature.EditValue = Conversion.ChangeTemperatureUnit(80, Constants.TemperatureUnit.Celsius, CType(Me.cmbTemperatureUnit.SelectedIndex, Constants.TemperatureUnit))
             End If
         End If
 

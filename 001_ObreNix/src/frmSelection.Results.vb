@@ -163,9 +163,6 @@ Partial Public Class frmSelection
         ' effect at the next fan reported, not at once.
         Cancel = Canceled
 
-        Dim CurDuty As Integer
-        CurDuty = Fan.SelectionDuty
-
         Dim NewNode As DevExpress.XtraTreeList.Nodes.TreeListNode
         Dim LeafNodes As New ArrayList
 
@@ -303,9 +300,7 @@ Partial Public Class frmSelection
     Private Function ConvertDecimal(ByVal Value As String) As String
         ' Both "." and "," become the current culture's decimal separator, e.g. "1.5" becomes
         ' "1,5" under a comma culture. CDbl can then parse it.
-        Dim FirstConvert As String = Value.Replace(".", CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator)
-        Dim SecondConvert As String = FirstConvert.Replace(",", CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator)
-        Return SecondConvert
+        Return Value.Replace(".", CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator).Replace(",", CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator)
     End Function
 
 #End Region

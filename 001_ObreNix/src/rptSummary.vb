@@ -48,7 +48,7 @@ Public Class rptSummary
             ' A fan with no active motor shows "-" in this column.
             Dim MotorText As String = "-"
             If Not Fan.Motors.ActiveMotor Is Nothing Then
-                Dim m As Drabetec.Cheetah2.Motor = CType(Fan.Motors.ActiveMotor, Drabetec.Cheetah2.Motor)
+                Dim m As Drabetec.Cheetah2.Motor = Fan.Motors.ActiveMotor
                 MotorText = String.Format("{0} {1} {2} {3}/{4}/{5}", m.Enclosure, Drabetec.Cheetah2.Conversion.PowerToString(m.RatedPower, Fan.SelectionInformation.PowerUnit, True), CStr(m.Poles) & "P", m.MaximumVoltage, m.RatedHertz, m.Phase)
             End If
             tblFan.Rows.Add(NewFanRow(Fan.Reference, Fan.Description, MotorText, Math.Round(Fan.SelectionSpeed) & " rpm", Fan.Quantity, Fan.Price))

@@ -81,7 +81,6 @@ Public Class rptTechnicalSummary
 
             Dim x As Integer = 0
             Dim y As Integer = 0
-            Dim h As Integer = 25
 
             'Create the table for the Fan
             Dim tblFan As New DevExpress.XtraReports.UI.XRTable
@@ -212,7 +211,7 @@ Public Class rptTechnicalSummary
             cell = New DevExpress.XtraReports.UI.XRTableCell
             ' A fan with no active motor shows "-" in this column.
             If Not Fan.Motors.ActiveMotor Is Nothing Then
-                Dim m As Motor = CType(Fan.Motors.ActiveMotor, Motor)
+                Dim m As Motor = Fan.Motors.ActiveMotor
                 ' Rated power keeps the fan's selection unit rather than the user's setting. Poles
                 ' get a "P" suffix, so 4 becomes "4P".
                 cell.Text = String.Format("{0} {1} {2} {3}/{4}/{5}", m.Enclosure, PowerToString(m.RatedPower, Fan.SelectionInformation.PowerUnit, True), CStr(m.Poles) & "P", m.MaximumVoltage, m.RatedHertz, m.Phase)
