@@ -62,23 +62,24 @@ Partial Public Class clsWU
         ' Check and update for updates...
         If SettingExists("WU_UpdateMode") And SettingExists("WU_LastUpdate") Then
 
-            ' Only modes 0 to 4 are recognised; any other value skips the check without an error.
+            ' Only the five UpdateMode values are recognised; any other value skips the check
+            ' without an error.
             Select Case My.Settings("WU_UpdateMode")
-                Case 0 ' Check at boot time
+                Case UpdateMode.Startup ' Check at boot time
                     Update()
 
-                Case 1 ' Check once a day
+                Case UpdateMode.Daily ' Check once a day
                     If My.Settings("WU_LastUpdate").AddDays(1) <= Now Then Update()
 
-                Case 2 ' Check once a week
+                Case UpdateMode.Weekly ' Check once a week
                     If My.Settings("WU_LastUpdate").AddDays(7) <= Now Then Update()
 
-                Case 3 ' Check once a month
+                Case UpdateMode.Monthly ' Check once a month
                     ' A month is a fixed 30 days. A last update at 09:00 on day 1 allows the next
                     ' check from 09:00 on day 31.
                     If My.Settings("WU_LastUpdate").AddDays(30) <= Now Then Update()
 
-                Case 4 ' Never check for updates
+                Case UpdateMode.Never ' Never check for updates
 
             End Select
 

@@ -16,9 +16,9 @@ Public Class frmConfig
 
         'Update check modes
         cmbUpdateMode.Properties.Items.Clear()
-        ' The order of these five items defines the index saved as WU_UpdateMode and the index 4
-        ' used in ResetPermissions. Clearing first stops duplicates when the language is
-        ' reapplied.
+        ' The order of these five items, that of UpdateMode, defines the index saved as
+        ' WU_UpdateMode and the UpdateMode.Never index used in ResetPermissions. Clearing first
+        ' stops duplicates when the language is reapplied.
         With cmbUpdateMode.Properties.Items
             .Add(clsLanguageEngine.Lang("frmConfig.cmbUpdateMode.ProgramStartup", "+|+"))
             .Add(clsLanguageEngine.Lang("frmConfig.cmbUpdateMode.OnceDay", "+|+"))
@@ -58,13 +58,13 @@ Public Class frmConfig
             chkPrintSelection.Enabled = .GetAccessRight(41)
             chkPrintSummary.Enabled = .GetAccessRight(42)
 
-            If .GetAccessRight(3) Then
+            If .GetAccessRight(UserDefined.AccessRights.WebUpdate) Then
                 grpProgramUpdates.Enabled = True
             Else
                 grpProgramUpdates.Enabled = False
-                ' Index 4 is the fifth item, Manually. The items must already exist, so
+                ' Never is the fifth item, Manually. The items must already exist, so
                 ' UpdateLanguages runs before this.
-                cmbUpdateMode.SelectedIndex = 4
+                cmbUpdateMode.SelectedIndex = UpdateMode.Never
             End If
 
             ' The contact fields are read-only and filled from the licence each time. SaveSettings
@@ -425,15 +425,14 @@ Public Class frmConfig
 
     Private Sub CheckUnits()
         ' The two branches must mirror the values set in cmbUnitPreset_SelectedIndexChanged.
-        ' Metric is every id and index at 0. Imperial is volume 3, pressure 3, power 1 and every
-        ' index at 1. If one side changes without the other, that preset shows as "...".
-        If cmbVolumeUnit.EditValue = 0 And cmbPressureUnit.EditValue = 0 And cmbPowerUnit.EditValue = 0 _
-        And cmbVelocityUnit.SelectedIndex = 0 And cmbDensity.SelectedIndex = 0 And cmbTemperature.SelectedIndex = 0 And cmbAltitude.SelectedIndex = 0 _
-        And cmbSoundDistance.SelectedIndex = 0 Then
+        ' If one side changes without the other, that preset shows as "...".
+        If cmbVolumeUnit.EditValue = VolumeUnit.SI And cmbPressureUnit.EditValue = PressureUnit.Pa And cmbPowerUnit.EditValue = PowerUnit.W _
+        And cmbVelocityUnit.SelectedIndex = VelocityType.Cubic And cmbDensity.SelectedIndex = DensityUnit.kgm3 And cmbTemperature.SelectedIndex = TemperatureUnit.Celsius And cmbAltitude.SelectedIndex = AltitudeUnit.Meter _
+        And cmbSoundDistance.SelectedIndex = DistanceUnit.Metre Then
             cmbUnitPreset.SelectedIndex = 0
-        ElseIf cmbVolumeUnit.EditValue = 3 And cmbPressureUnit.EditValue = 3 And cmbPowerUnit.EditValue = 1 _
-        And cmbVelocityUnit.SelectedIndex = 1 And cmbDensity.SelectedIndex = 1 And cmbTemperature.SelectedIndex = 1 And cmbAltitude.SelectedIndex = 1 _
-        And cmbSoundDistance.SelectedIndex = 1 Then
+        ElseIf cmbVolumeUnit.EditValue = VolumeUnit.cfm And cmbPressureUnit.EditValue = PressureUnit.inWG And cmbPowerUnit.EditValue = PowerUnit.hp _
+        And cmbVelocityUnit.SelectedIndex = VelocityType.Imperial And cmbDensity.SelectedIndex = DensityUnit.lbft3 And cmbTemperature.SelectedIndex = TemperatureUnit.Fahrenheit And cmbAltitude.SelectedIndex = AltitudeUnit.Feet _
+        And cmbSoundDistance.SelectedIndex = DistanceUnit.Foot Then
             cmbUnitPreset.SelectedIndex = 1
         Else
             ' The current mix of units matches neither preset.
@@ -450,32 +449,32 @@ Public Class frmConfig
 
         Select Case cmbUnitPreset.SelectedIndex
             Case 0
-                cmbVolumeUnit.EditValue = CShort(0)
-                cmbPressureUnit.EditValue = CShort(0)
-                cmbPowerUnit.EditValue = CShort(0)
+                cmbVolumeUnit.EditValue = CShort(VolumeUnit.SI)
+                cmbPressureUnit.EditValue = CShort(PressureUnit.Pa)
+                cmbPowerUnit.EditValue = CShort(PowerUnit.W)
 
-                cmbVelocityUnit.SelectedIndex = 0
-                cmbDensity.SelectedIndex = 0
-                cmbTemperature.SelectedIndex = 0
-                cmbAltitude.SelectedIndex = 0
+                cmbVelocityUnit.SelectedIndex = VelocityType.Cubic
+                cmbDensity.SelectedIndex = DensityUnit.kgm3
+                cmbTemperature.SelectedIndex = TemperatureUnit.Celsius
+                cmbAltitude.SelectedIndex = AltitudeUnit.Meter
 
                 'Sound Distance
-                cmbSoundDistance.SelectedIndex = 0
+                cmbSoundDistance.SelectedIndex = DistanceUnit.Metre
                 ' The label beside the distance box follows the preset's distance unit.
                 lblConfigSoundDistanceUnit.Text = "m"
 
             Case 1
-                cmbVolumeUnit.EditValue = CShort(3)
-                cmbPressureUnit.EditValue = CShort(3)
-                cmbPowerUnit.EditValue = CShort(1)
+                cmbVolumeUnit.EditValue = CShort(VolumeUnit.cfm)
+                cmbPressureUnit.EditValue = CShort(PressureUnit.inWG)
+                cmbPowerUnit.EditValue = CShort(PowerUnit.hp)
 
-                cmbVelocityUnit.SelectedIndex = 1
-                cmbDensity.SelectedIndex = 1
-                cmbTemperature.SelectedIndex = 1
-                cmbAltitude.SelectedIndex = 1
+                cmbVelocityUnit.SelectedIndex = VelocityType.Imperial
+                cmbDensity.SelectedIndex = DensityUnit.lbft3
+                cmbTemperature.SelectedIndex = TemperatureUnit.Fahrenheit
+                cmbAltitude.SelectedIndex = AltitudeUnit.Feet
 
                 'Sound Distance
-                cmbSoundDistance.SelectedIndex = 1
+                cmbSoundDistance.SelectedIndex = DistanceUnit.Foot
                 lblConfigSoundDistanceUnit.Text = "ft"
         End Select
 

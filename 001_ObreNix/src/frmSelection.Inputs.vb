@@ -273,16 +273,16 @@ Partial Public Class frmSelection
 
         Me.lblCalcDensityUnit.Text = Me.cmbDensityUnit.SelectedItem
 
-        ' The default density depends only on whether unit index 0 is selected. Any other unit
-        ' gets 0.075.
-        If Me.cmbDensityUnit.SelectedIndex = 0 Then
+        ' The default density depends only on whether kg/m³ is selected. Any other unit gets
+        ' 0.075.
+        If Me.cmbDensityUnit.SelectedIndex = DensityUnit.kgm3 Then
             Me.txtDensity.Text = 1.2D
         Else
             Me.txtDensity.Text = 0.075
         End If
 
-        ' Same rule for temperature: 20 at index 0, otherwise 68.
-        If Me.cmbTemperatureUnit.SelectedIndex = 0 Then
+        ' Same rule for temperature: 20 in Celsius, otherwise 68.
+        If Me.cmbTemperatureUnit.SelectedIndex = TemperatureUnit.Celsius Then
             Me.txtTemperature.Text = 20D
         Else
             Me.txtTemperature.Text = 68
@@ -370,10 +370,10 @@ Partial Public Class frmSelection
                     .Altitude = Me.ConvertDecimal(txtAltitude.Text)
                 End If
                 .AltitudeUnit = CType(Me.cmbAltitudeUnit.SelectedIndex, Constants.DistanceUnit)
-                ' The argument is true only when density unit index 0 is selected. The result is
-                ' shown with two decimals, e.g. 1.2 becomes "1.20". Setting the text raises
+                ' The argument is true only when kg/m³ is selected. The result is shown with two
+                ' decimals, e.g. 1.2 becomes "1.20". Setting the text raises
                 ' txtCalcDensity.EditValueChanged, which clears the results.
-                Me.txtCalcDensity.Text = .ComputeDensity(Me.cmbDensityUnit.SelectedIndex = 0).ToString("F2")
+                Me.txtCalcDensity.Text = .ComputeDensity(Me.cmbDensityUnit.SelectedIndex = DensityUnit.kgm3).ToString("F2")
             End If
         End With
 

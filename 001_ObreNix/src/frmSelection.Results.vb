@@ -20,13 +20,12 @@ Partial Public Class frmSelection
         myInfo.Conditions.TemperatureUnit = CType(cmbTemperatureUnit.SelectedIndex, Constants.TemperatureUnit)
 
         If txtTemperature.Text <> "0" And txtTemperature.Text.Trim <> "" Then
-            ' The new index names the target unit. Index 0 converts Fahrenheit to Celsius (212 ->
-            ' 100) and index 1 converts Celsius to Fahrenheit (100 -> 212). A blank entry or
-            ' exactly "0" is left unchanged.
+            ' The new index names the target unit. Celsius converts from Fahrenheit (212 -> 100) and
+            ' Fahrenheit from Celsius (100 -> 212). A blank entry or exactly "0" is left unchanged.
             Select Case cmbTemperatureUnit.SelectedIndex
-                Case 0
+                Case TemperatureUnit.Celsius
                     txtTemperature.Text = 0.5555555555555556 * (CDbl(txtTemperature.Text) - 32)
-                Case 1
+                Case TemperatureUnit.Fahrenheit
                     txtTemperature.Text = 1.8 * CDbl(txtTemperature.Text) + 32
             End Select
         End If
@@ -37,11 +36,11 @@ Partial Public Class frmSelection
     Private Sub cmbAltitude_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbAltitudeUnit.SelectedIndexChanged
         myInfo.Conditions.AltitudeUnit = CType(cmbAltitudeUnit.SelectedIndex, Constants.DistanceUnit)
         If txtAltitude.Text.Length > 0 Then
-            ' Index 0 converts feet to metres (1000 -> 304.8) and index 1 converts metres to feet.
+            ' Meter converts from feet (1000 -> 304.8) and Feet converts from metres.
             Select Case cmbAltitudeUnit.SelectedIndex
-                Case 0
+                Case AltitudeUnit.Meter
                     txtAltitude.Text = CDbl(txtAltitude.Text) * 0.3048
-                Case 1
+                Case AltitudeUnit.Feet
                     txtAltitude.Text = CDbl(txtAltitude.Text) / 0.3048
             End Select
         End If
